@@ -193,16 +193,16 @@ Partial Public Class Form5
             tr = 0
 
             For tr = 1 To gridfilternr
-                h = InStr(Trim(gridfilter(tr)), "*")
+                h = InStr(Trim(Globala.gridfilter(tr)), "*")
                 If h > 1 Then
-                    If Mid(Trim(gridfilter(tr)), 1, h - 1) = Mid(Trim(grid), 1, h - 1) Then
+                    If Mid(Trim(Globala.gridfilter(tr)), 1, h - 1) = Mid(Trim(grid), 1, h - 1) Then
                         f2 = 1
                         rotate13()
                         DataGridView13.Rows(0).Cells(0).Value = txt
                         Exit For
                     End If
                 Else
-                    If Trim(gridfilter(tr)) = Trim(grid) Then
+                    If Trim(Globala.gridfilter(tr)) = Trim(grid) Then
                         f2 = 1
                         rotate13()
                         DataGridView13.Rows(0).Cells(0).Value = txt

@@ -665,8 +665,7 @@ Err_Handler:
                 oMailBody = oMailBody & "<table width='80%' border='0' cellpadding='0' cellspacing='0' bgcolor='white'>"
                 oMailBody = oMailBody & "</tr>"
                 oMailBody = oMailBody & "<tr>"
-                ' The HTML heading takes its name from def(7), while the plain-text body uses
-                ' par(7).
+                ' Both bodies name the sender from def(7).
                 oMailBody = oMailBody & "<td><h1><center><span style='color:#0000FF'><u>" & "Nytt spot dxcluster bandfilter från: " & def(7) & "</u></span></center></h1></td>"
                 oMailBody = oMailBody & "</tr>"
                 oMailBody = oMailBody & "<br>"
@@ -680,7 +679,7 @@ Err_Handler:
                 oMailBody = oMailBody & "</tr>"
                 oMailBody = oMailBody & "</table></body></html>"
             Else
-                oMailBody = "DXspot från dxcluster från:" & par(7) & " "
+                oMailBody = "DXspot från dxcluster från:" & def(7) & " "
                 oMailBody = oMailBody & Now & "   " & spot
 
 

@@ -80,7 +80,7 @@ Partial Public Class Form5
                     ' text, never both.
                     Exit Sub
                 End If
-                mail.Body = "DXspot från dxcluster från:" & par(7) & " " & Now() & "   " & spot
+                mail.Body = "DXspot från dxcluster från:" & def(7) & " " & Now() & "   " & spot
 
                 SmtpMail.Send(mail)
             End If
@@ -265,7 +265,7 @@ Partial Public Class Form5
 
                     Exit Sub
                 End If
-                mail.Body = "DXspot från dxcluster från:" & par(7) & " " & Now() & "   " & spot
+                mail.Body = "DXspot från dxcluster från:" & def(7) & " " & Now() & "   " & spot
 
                 SmtpMail.Send(mail)
             End If
@@ -341,7 +341,7 @@ Partial Public Class Form5
                     Exit Sub
                 End If
 
-                mail.Body = "DXspot från dxcluster från:" & par(7) & " " & Now() & "   " & spot
+                mail.Body = "DXspot från dxcluster från:" & def(7) & " " & Now() & "   " & spot
 
                 SmtpMail.Send(mail)
             End If

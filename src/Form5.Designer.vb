@@ -137,5 +137,8 @@ Partial Class Form5
         Friend WithEvents ClublogLiveStreamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SmsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RotorstyrningToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    End Sub
 #End Region
 End Class

@@ -1,0 +1,101 @@
+Imports System.IO
+Imports System.IO.Ports
+
+Partial Public Class Form11
+    Inherits System.Windows.Forms.Form
+
+    ' Porten till radion. Den öppnas av CommPortSetup och är Nothing när ingen radio är ansluten.
+    Dim radioport As SerialPort
+
+    ''' <summary>
+    ''' Läser bevakningslistan, ett call eller mönster per rad (SM5ABC, SM*, */P), till filtercall och
+    ''' ListBox1. Saknas filen blir listan tom.
+    ''' </summary>
+    Sub lescallfilter()
+        Try
+            ListBox1.Items.Clear()
+            filtercallnr = 0
+            If File.Exists(path1 & "filtercall.txt") = False Then Exit Sub
+            For Each rad As String In File.ReadAllLines(path1 & "filtercall.txt", System.Text.Encoding.Default)
+                If Trim(rad) <> "" Then
+                    filtercallnr = filtercallnr + 1
+                    filtercall(filtercallnr) = UCase(Trim(rad))
+                    ListBox1.Items.Add(filtercall(filtercallnr))
+                End If
+            Next
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Läser inloggningsskriptet, ett kommando per rad, till Logonscript1 och logonscriptnr.
+    ''' </summary>
+    Sub lesloginscript()
+        Try
+            logonscriptnr = 0
+            If File.Exists(path1 & "loginscript.txt") = False Then Exit Sub
+            For Each rad As String In File.ReadAllLines(path1 & "loginscript.txt", System.Text.Encoding.Default)
+                If Trim(rad) <> "" Then
+                    logonscriptnr = logonscriptnr + 1
+                    Logonscript1(logonscriptnr) = Trim(rad)
+                End If
+            Next
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Radiomodell, COM-port och hastighet ur cat.ini (sektion Cat, nycklarna 1 till 3).
+    ''' </summary>
+    Sub lescat()
+        Try
+            Dim ini As New IniFile(path1 & "cat.ini")
+            If My.Computer.FileSystem.FileExists(path1 & "cat.ini") = False Then Exit Sub
+            ComboBox1.Text = ini.GetString("Cat", 1, "")
+            ComboBox2.Text = ini.GetString("Cat", 2, "")
+            ComboBox3.Text = ini.GetString("Cat", 3, "")
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Öppnar radions port med 8 databitar och 2 stoppbitar. Utan vald port, eller om den inte går
+    ''' att öppna, förblir radion oansluten utan meddelande.
+    ''' </summary>
+    Sub CommPortSetup()
+        Try
+            If radioport IsNot Nothing Then radioport.Close()
+            radioport = Nothing
+            If ComboBox2.Text = "" Then Exit Sub
+            Dim port As New SerialPort(ComboBox2.Text, Val(ComboBox3.Text), Parity.None, 8, StopBits.Two)
+            port.Open()
+            radioport = port
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ställer radion på spottens frekvens (kHz-text, till exempel "14074.0") med CAT-kommandot för
+    ''' radion i ComboBox1. Frekvensen skickas som fyra BCD-byte i enheter om 10 Hz.
+    ''' </summary>
+    Sub sendradio(ByVal frekvens)
+        Try
+            If radioport Is Nothing OrElse radioport.IsOpen = False Then Exit Sub
+            Dim siffror As String = Format(CLng(Val(frekvens) * 100), "00000000")
+            Dim bcd(3) As Byte
+            For n As Integer = 0 To 3
+                bcd(n) = Convert.ToByte(Mid(siffror, n * 2 + 1, 2), 16)
+            Next
+            Select Case ComboBox1.Text
+                Case "FT-1000MP"
+                    radioport.Write(New Byte() {bcd(3), bcd(2), bcd(1), bcd(0), &HA}, 0, 5)
+                Case "FT-847", "FT-736R"
+                    radioport.Write(New Byte() {0, 0, 0, 0, 0}, 0, 5)
+                    radioport.Write(New Byte() {bcd(0), bcd(1), bcd(2), bcd(3), 1}, 0, 5)
+                Case Else
+                    radioport.Write(New Byte() {bcd(0), bcd(1), bcd(2), bcd(3), 1}, 0, 5)
+            End Select
+        Catch
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class Form21
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Rotorstyrning
+
+End Class
