@@ -236,7 +236,7 @@ Partial Public Class Form11
     ''' </summary>
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         Try
-            Dim inifil1 As New IniFile(path1 & "\smtp.ini")
+            Dim inifil1 As New IniFile(path1 & "smtp.ini")
 
             smtp(1) = TextBox18.Text
             smtp(2) = TextBox19.Text

@@ -180,7 +180,7 @@ bb:
             Dim con As IO.StreamWriter
             ' The file is opened with append set to False, so it is replaced by the rows currently
             ' held in memory.
-            con = New IO.StreamWriter(path1 & "\Clustermail\call.txt", False)
+            con = New IO.StreamWriter(path1 & "Clustermail\call.txt", False)
             For nr = 1 To filtercallbandnr
                 ut = ""
                 ' Rows whose call is "***" are left out of the file. This is how a deletion takes
@@ -238,7 +238,7 @@ bb:
 
 ab:     Try
             Dim con As IO.StreamWriter
-            con = New IO.StreamWriter(path1 & "clustermail\call.txt", True)
+            con = New IO.StreamWriter(path1 & "Clustermail\call.txt", True)
             con.WriteLine(ut)
             con.Close()
         Catch

@@ -69,7 +69,7 @@ Partial Public Class Form11
 
     End Sub
 
-    Private Sub Form11_Load(sender As Object, e As EventArgs)
+    Private Sub Form11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Plain assignment replaces any text the box already holds, so it has to run before the
         ' append below. The trailing spaces are the only separator between the two node
         ' descriptions, since no line break is inserted.

@@ -59,4 +59,67 @@ Partial Public Class Form5
         Button23_Click(Button23, EventArgs.Empty)
         Label4.Text = "Kp " & kpv
     End Sub
+
+    Private Sub Snabbval_Click(sender As Object, e As EventArgs) Handles Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button11.Click
+        send(sender.Text)
+        TabControl1.SelectedTab = Terminal
+    End Sub
+
+    Private Sub Snabbval_MouseDown(sender As Object, e As MouseEventArgs) Handles Button3.MouseDown, Button4.MouseDown, Button5.MouseDown, Button6.MouseDown, Button7.MouseDown, Button8.MouseDown, Button9.MouseDown, Button11.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Dim input As String
+            input = InputBox("Skriv in kortkomando")
+            If input = "" Then Exit Sub
+            sender.Text = input
+            Call sparasnabbval()
+        End If
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Panel1.Visible = True
+    End Sub
+
+    ' Larmknapparna döljer sig själva när de klickas, som Button17, Button18 och Button20.
+    Private Sub Larmknapp_Click(sender As Object, e As EventArgs) Handles Button13.Click, Button14.Click, Button15.Click, Button16.Click
+        sender.Visible = False
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+    End Sub
+
+    ' Vakthunden: Timer4 nollställer wd när data kommer och ansluter på nytt efter 1800.
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        wd = wd + 1
+    End Sub
+
+    ' kollafiltergrid sätter f2 vid en träff i gridfiltret.
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
+        If f2 = 1 Then
+            Button20.Visible = True
+            f2 = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Radhanteraren i ve7cc-läge. En CC11-rad (1 frekvens, 2 call, 3 datum, 4 tid, 5 kommentar,
+    ''' 6 spotter) skrivs om till en "DX de"-rad i de kolumner Timer4 läser, och Timer4 hanterar
+    ''' sedan raden som vilken annan rad som helst.
+    ''' </summary>
+    Private Sub Timer9_Tick(sender As Object, e As EventArgs) Handles Timer9.Tick
+        Try
+            Dim n As Integer = InStr(inn, vbCrLf)
+            If n > 0 And Mid(inn, 1, 5) = "CC11^" Then
+                CC11_filter(Mid(inn, 1, n - 1))
+                Dim rad As String = Space(80)
+                Mid(rad, 1) = "DX de " & CC11(6) & ":"
+                Mid(rad, 25 - Len(CC11(1))) = CC11(1)
+                Mid(rad, 27) = CC11(2)
+                Mid(rad, 40, 30) = CC11(5)
+                Mid(rad, 71) = CC11(4)
+                inn = RTrim(rad) & Mid(inn, n)
+            End If
+        Catch
+        End Try
+        Timer4_Tick(sender, e)
+    End Sub
 End Class

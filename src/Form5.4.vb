@@ -11,9 +11,10 @@ Partial Public Class Form5
             Dim h As Integer
             Dim band As Integer
             tr = 0
-            ' Maps the spot frequency to a filter column, 2 through 16. Both ends of each range
-            ' count, so 14074 falls in 13999 To 14351 and selects column 11.
-            Select Case frq
+            ' Maps the spot frequency to a filter column, 2 through 16. Val reads the kHz text
+            ' ("14074.0") whatever the culture. Both ends of each range count, so 14074 falls in
+            ' 13999 To 14351 and selects column 11.
+            Select Case Val(frq)
                 Case 1239000 To 1301000
                     band = 2
                 Case 431999 To 439000

@@ -399,6 +399,12 @@ saknasfrq:
                         reddxcluster = "CALFILTER"
                     End If
                 End If
+                f1 = 0
+                kollafiltercallband(Trim(speare), xcall, inn4)
+                If f1 = 1 Then
+                    reddxcluster = "CALFILTER"
+                End If
+                kollafiltergrid(inn8, xcall)
                 ' speare is already trimmed, so this is an exact match against def(1). It
                 ' overrides a call-filter or band colour.
                 If speare = def(1) Then

@@ -462,7 +462,7 @@ Err_Handler:
 
     End Sub
 
-    Private Sub InställningarToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles InställningarToolStripMenuItem1.Click
+    Private Sub InställningarToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles InställningarToolStripMenuItem1.Click, InställningarToolStripMenuItem.Click
 
         ' All Form11 readers run before Show, so the settings form opens with its fields already
         ' filled.

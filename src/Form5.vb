@@ -77,6 +77,9 @@ Partial Public Class Form5
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         connect()
     End Sub
+    Private Sub Form5_Load(sender As Object, e As EventArgs) Handles Me.Load
+        lessetupp()
+    End Sub
     Sub lessetupp()
         Try
 
@@ -105,6 +108,7 @@ Partial Public Class Form5
             ferger()
             lessmprefix()
             leslankar()
+            lesfillankar()
             lesblockfilter()
             formupdate()
 

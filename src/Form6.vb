@@ -1,0 +1,16 @@
+Public Class Form6
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Try
+            ' Frekvens och call måste finnas, kommentaren får vara tom.
+            If Trim(TextBox1.Text) = "" Or Trim(TextBox2.Text) = "" Then
+                MsgBox("Fyll i frekvens och call")
+                Exit Sub
+            End If
+            Form5.send(Trim("DX " & Trim(TextBox1.Text) & " " & Trim(TextBox2.Text) & " " & Trim(TextBox3.Text)))
+        Catch
+
+        End Try
+    End Sub
+
+End Class

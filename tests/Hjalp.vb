@@ -1,0 +1,305 @@
+Imports System.Collections.Concurrent
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+' Programmets fönster och timrar hör till en tråd; alla tester körs därför på en och samma tråd.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module Ui
+    Private ReadOnly jobb As New BlockingCollection(Of Action)
+    Private trad As Thread
+
+    ' Kör testets kropp på programmets UI-tråd, i en ny tom arbetskatalog.
+    Public Sub Kor(kropp As Action)
+        If trad Is Nothing Then
+            trad = New Thread(Sub()
+                                  For Each j As Action In jobb.GetConsumingEnumerable()
+                                      j()
+                                  Next
+                              End Sub)
+            trad.IsBackground = True
+            trad.SetApartmentState(ApartmentState.STA)
+            trad.Start()
+        End If
+        Dim fel As Exception = Nothing
+        Dim klar As New ManualResetEventSlim
+        jobb.Add(Sub()
+                     Try
+                         Nystart()
+                         kropp()
+                     Catch ex As Exception
+                         fel = ex
+                     End Try
+                     klar.Set()
+                 End Sub)
+        If Not klar.Wait(60000) Then Throw New TimeoutException("testet blev inte klart")
+        If fel IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(fel).Throw()
+    End Sub
+
+    Public ReadOnly Property F5 As Form5
+        Get
+            Return Clusterm.My.MyProject.Forms.Form5
+        End Get
+    End Property
+
+    Public ReadOnly Property F11 As Form11
+        Get
+            Return Clusterm.My.MyProject.Forms.Form11
+        End Get
+    End Property
+
+    ' Stänger alla fönster, nollställer det delade tillståndet och byter till en tom katalog.
+    Private Sub Nystart()
+        For Each p As PropertyInfo In GetType(Clusterm.My.MyProject.MyForms).GetProperties()
+            If GetType(Form).IsAssignableFrom(p.PropertyType) AndAlso p.CanWrite Then p.SetValue(Clusterm.My.MyProject.Forms, Nothing)
+        Next
+        For Each f As FieldInfo In GetType(Globala).GetFields(BindingFlags.Static Or BindingFlags.Public)
+            If f.FieldType.IsArray Then
+                Array.Clear(CType(f.GetValue(Nothing), Array), 0, CType(f.GetValue(Nothing), Array).Length)
+            ElseIf Not f.IsLiteral Then
+                f.SetValue(Nothing, If(f.FieldType.IsValueType, Activator.CreateInstance(f.FieldType), Nothing))
+            End If
+        Next
+        path1 = "c:\contest475\"
+        path2 = "c:\contest475\app2\"
+        startup = 1
+        Dim katalog As String = Path.Combine(Path.GetTempPath(), "clusterm-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(katalog)
+        Directory.SetCurrentDirectory(katalog)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bandplan_r1.xml"), path1 & "bandplan_r1.xml")
+    End Sub
+
+    ' Skriver en av programmets filer (path1 & namn) i arbetskatalogen.
+    Public Sub Fil(namn As String, ParamArray rader() As String)
+        File.WriteAllLines(path1 & namn, rader)
+    End Sub
+
+    ' Låter programmets meddelanden och timrar gå tills villkoret håller, högst ms millisekunder.
+    Public Function Vanta(villkor As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
+        Dim sw As Stopwatch = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If villkor() Then Return True
+            Thread.Sleep(5)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return villkor()
+    End Function
+
+    ' Ett klick, som användarens, även på en kontroll vars flik inte visas.
+    Public Sub Klicka(kontroll As Object)
+        kontroll.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontroll, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Hoj(kontroll As Control, e As EventArgs, handelse As String)
+        kontroll.GetType().GetMethod("On" & handelse, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(kontroll, {e})
+    End Sub
+
+    ' Svarar på nästa modala dialog (MsgBox eller InputBox): skriver svaret i dess textruta och
+    ' trycker OK. Dialogens text hamnar i DialogText.
+    Public DialogText As String
+    Public Sub SvaraDialog(Optional svar As String = Nothing)
+        DialogText = Nothing
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal Then
+                                       t.Stop()
+                                       DialogText = String.Join(" ", Alla(f).Select(Function(c) c.Text))
+                                       If svar IsNot Nothing Then
+                                           For Each tb As TextBox In Alla(f).OfType(Of TextBox)()
+                                               tb.Text = svar
+                                           Next
+                                       End If
+                                       Dim ok As Button = Alla(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK")
+                                       If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Function Alla(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(b) {b}.Concat(Alla(b)))
+    End Function
+
+    ' Raden som visas längst ned i terminalen.
+    Public Function Terminalrader() As List(Of String)
+        Return F5.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList()
+    End Function
+
+    ' En DX-rad i nodens kolumner: spotter från 7, frekvens slutar i 24, call från 27,
+    ' kommentar från 40, tid från 71 och lokator från 77.
+    Public Function Dxrad(spotter As String, frekvens As String, dxcall As String, kommentar As String, Optional loc As String = "") As String
+        Dim rad As String = Space(80)
+        Mid(rad, 1) = "DX de " & spotter & ":"
+        Mid(rad, 25 - Len(frekvens)) = frekvens
+        Mid(rad, 27) = dxcall
+        Mid(rad, 40, 30) = kommentar
+        Mid(rad, 71) = "1200Z"
+        Mid(rad, 77) = loc
+        Return RTrim(rad)
+    End Function
+End Module
+
+' Spelar DX-klusternoden: lyssnar på 127.0.0.1 och samlar raderna programmet skickar.
+Public Class Nod
+    Implements IDisposable
+    Private ReadOnly lyssnare As New TcpListener(IPAddress.Loopback, 0)
+    Private ReadOnly rader As New BlockingCollection(Of String)
+    Private ReadOnly klienter As New List(Of TcpClient)
+    Public ReadOnly Port As Integer
+
+    Public Sub New()
+        lyssnare.Start()
+        Port = CType(lyssnare.LocalEndpoint, IPEndPoint).Port
+        Dim t As New Thread(Sub()
+                                Try
+                                    Do
+                                        Dim k As TcpClient = lyssnare.AcceptTcpClient()
+                                        SyncLock klienter
+                                            klienter.Add(k)
+                                        End SyncLock
+                                        Dim l As New Thread(Sub() Las(k))
+                                        l.IsBackground = True
+                                        l.Start()
+                                    Loop
+                                Catch
+                                End Try
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
+    Public ReadOnly Property Anslutningar As Integer
+        Get
+            SyncLock klienter
+                Return klienter.Count
+            End SyncLock
+        End Get
+    End Property
+
+    Private Sub Las(k As TcpClient)
+        Try
+            Dim r As New StreamReader(k.GetStream(), Text.Encoding.Default)
+            Do
+                Dim rad As String = r.ReadLine()
+                If rad Is Nothing Then Exit Do
+                rader.Add(rad)
+            Loop
+        Catch
+        End Try
+    End Sub
+
+    ' Skickar text till den senast anslutna klienten.
+    Public Sub Skicka(rad As String)
+        Vanta(Function() Anslutningar > 0)
+        Dim b As Byte() = Text.Encoding.Default.GetBytes(rad)
+        SyncLock klienter
+            klienter.Last().GetStream().Write(b, 0, b.Length)
+        End SyncLock
+    End Sub
+
+    ' Väntar (medan programmet arbetar) på en rad från programmet som uppfyller villkoret.
+    Public Function VantaRad(villkor As Func(Of String, Boolean), Optional ms As Integer = 5000) As String
+        Dim sw As Stopwatch = Stopwatch.StartNew()
+        Dim rad As String = Nothing
+        Do
+            Application.DoEvents()
+            If rader.TryTake(rad, 10) AndAlso villkor(rad) Then Return rad
+        Loop While sw.ElapsedMilliseconds < ms
+        Return Nothing
+    End Function
+
+    ' Alla rader som kommit hittills.
+    Public Function Mottaget(Optional ms As Integer = 300) As List(Of String)
+        Vanta(Function() False, ms)
+        Dim lista As New List(Of String)
+        Dim rad As String = Nothing
+        While rader.TryTake(rad)
+            lista.Add(rad)
+        End While
+        Return lista
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        lyssnare.Stop()
+        SyncLock klienter
+            For Each k As TcpClient In klienter
+                k.Close()
+            Next
+        End SyncLock
+    End Sub
+End Class
+
+' En liten SMTP-mottagare på 127.0.0.1 som sparar varje brev (mottagare och innehåll).
+Public Class SmtpMottagare
+    Implements IDisposable
+    Private ReadOnly lyssnare As New TcpListener(IPAddress.Loopback, 0)
+    Public ReadOnly Brev As New BlockingCollection(Of String)
+    Public ReadOnly Port As Integer
+
+    Public Sub New()
+        lyssnare.Start()
+        Port = CType(lyssnare.LocalEndpoint, IPEndPoint).Port
+        Dim t As New Thread(Sub()
+                                Try
+                                    Do
+                                        Dim k As TcpClient = lyssnare.AcceptTcpClient()
+                                        Dim l As New Thread(Sub() Samtal(k))
+                                        l.IsBackground = True
+                                        l.Start()
+                                    Loop
+                                Catch
+                                End Try
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
+    Private Sub Samtal(k As TcpClient)
+        Try
+            Using k
+                Dim s As NetworkStream = k.GetStream()
+                Dim r As New StreamReader(s)
+                Dim w As New StreamWriter(s) With {.NewLine = vbCrLf, .AutoFlush = True}
+                Dim brevet As New Text.StringBuilder
+                w.WriteLine("220 localhost")
+                Do
+                    Dim rad As String = r.ReadLine()
+                    If rad Is Nothing Then Exit Do
+                    Dim kommando As String = rad.ToUpperInvariant()
+                    If kommando.StartsWith("DATA") Then
+                        w.WriteLine("354 go")
+                        rad = r.ReadLine()
+                        While rad IsNot Nothing AndAlso rad <> "."
+                            brevet.AppendLine(rad)
+                            rad = r.ReadLine()
+                        End While
+                        Brev.Add(brevet.ToString())
+                        brevet.Clear()
+                        w.WriteLine("250 ok")
+                    ElseIf kommando.StartsWith("QUIT") Then
+                        w.WriteLine("221 bye")
+                        Exit Do
+                    Else
+                        If kommando.StartsWith("RCPT TO") Then brevet.AppendLine(rad)
+                        w.WriteLine("250 ok")
+                    End If
+                Loop
+            End Using
+        Catch
+        End Try
+    End Sub
+
+    Public Function VantaBrev(Optional ms As Integer = 5000) As String
+        Dim b As String = Nothing
+        Vanta(Function() Brev.TryTake(b), ms)
+        Return b
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        lyssnare.Stop()
+    End Sub
+End Class
