@@ -14,7 +14,7 @@ needs_build() {
     [ ! -f "$1" ] || [ -n "$(find "$2" \( -name bin -o -name obj \) -prune -o -type f -newer "$1" -print -quit)" ]
 }
 if needs_build "$CLUSTERM" src || needs_build "$NODE" stubs/node; then
-    if grep -qs Node.vbproj ./*.sln; then
+    if grep -qs Node.vbproj ./*.sln ./*.slnx; then
         dotnet build
     else
         dotnet build src/Clusterm.vbproj

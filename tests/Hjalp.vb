@@ -52,6 +52,12 @@ Public Module Ui
 
     ' Stänger alla fönster, nollställer det delade tillståndet och byter till en tom katalog.
     Private Sub Nystart()
+        ' Förra testets förbindelse stängs, så att dess lästråd slutar innan nästa test börjar.
+        Dim f5gammal As Form5 = Clusterm.My.MyProject.Forms.m_Form5
+        If f5gammal IsNot Nothing Then
+            CType(GetType(Form5).GetField("clientSocket", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f5gammal), TcpClient).Close()
+            Thread.Sleep(100)
+        End If
         For Each p As PropertyInfo In GetType(Clusterm.My.MyProject.MyForms).GetProperties()
             If GetType(Form).IsAssignableFrom(p.PropertyType) AndAlso p.CanWrite Then p.SetValue(Clusterm.My.MyProject.Forms, Nothing)
         Next
@@ -69,6 +75,31 @@ Public Module Ui
         Directory.CreateDirectory(katalog)
         Directory.SetCurrentDirectory(katalog)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bandplan_r1.xml"), path1 & "bandplan_r1.xml")
+    End Sub
+
+    ' Startar programmet som användaren gör (Form5 öppnas och läser sina filer).
+    Public Sub Starta()
+        If Not File.Exists(path1 & "contest475.ini") Then Fil("contest475.ini", "[Settings]", "1=SM5TST", "5=127.0.0.1", "6=7300", "7=SM5TST")
+        F5.Show()
+    End Sub
+
+    ' Startar programmet, ansluter till noden och loggar in.
+    Public Sub Ansluten(nod As Nod)
+        Fil("contest475.ini", "[Settings]", "1=SM5TST", "5=127.0.0.1", "6=" & nod.Port, "7=SM5TST")
+        F5.Show()
+        Klicka(F5.Button1)
+        nod.Skicka("login: ")
+        Assert.NotNull(nod.VantaRad(Function(r) r = "SM5TST"))
+        nod.Mottaget()
+    End Sub
+
+    ' Lägger rader från noden i programmets inbuffert och väntar tills Timer4 har hanterat dem.
+    Public Sub Rad(ParamArray rader() As String)
+        For Each r As String In rader
+            inn = inn & r & vbCrLf
+        Next
+        Assert.True(Vanta(Function() inn = ""))
+        Vanta(Function() False, 50)
     End Sub
 
     ' Skriver en av programmets filer (path1 & namn) i arbetskatalogen.
@@ -277,7 +308,12 @@ Public Class SmtpMottagare
                             brevet.AppendLine(rad)
                             rad = r.ReadLine()
                         End While
-                        Brev.Add(brevet.ToString())
+                        Dim innehall As String = brevet.ToString()
+                        Dim kropp As Integer = innehall.IndexOf(Environment.NewLine & Environment.NewLine)
+                        If innehall.Contains("Content-Transfer-Encoding: base64") And kropp > 0 Then
+                            innehall = innehall.Substring(0, kropp) & Environment.NewLine & Text.Encoding.UTF8.GetString(Convert.FromBase64String(innehall.Substring(kropp)))
+                        End If
+                        Brev.Add(innehall)
                         brevet.Clear()
                         w.WriteLine("250 ok")
                     ElseIf kommando.StartsWith("QUIT") Then

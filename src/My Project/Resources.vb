@@ -15,24 +15,24 @@ Namespace My.Resources
                 Return Text.Encoding.UTF8.GetString(hamta("bandplan_r1.xml"))
             End Get
         End Property
-        Friend ReadOnly Property ding As Byte()
+        Friend ReadOnly Property ding As IO.Stream
             Get
-                Return hamta("ding.wav")
+                Return New IO.MemoryStream(hamta("ding.wav"))
             End Get
         End Property
-        Friend ReadOnly Property amb As Byte()
+        Friend ReadOnly Property amb As IO.Stream
             Get
-                Return hamta("amb.wav")
+                Return New IO.MemoryStream(hamta("amb.wav"))
             End Get
         End Property
-        Friend ReadOnly Property stort As Byte()
+        Friend ReadOnly Property stort As IO.Stream
             Get
-                Return hamta("stort.wav")
+                Return New IO.MemoryStream(hamta("stort.wav"))
             End Get
         End Property
-        Friend ReadOnly Property Air_Horn_com As Byte()
+        Friend ReadOnly Property Air_Horn_com As IO.Stream
             Get
-                Return hamta("Air_Horn_com.wav")
+                Return New IO.MemoryStream(hamta("Air_Horn_com.wav"))
             End Get
         End Property
         Friend ReadOnly Property VUSHF As Byte()
