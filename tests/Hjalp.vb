@@ -38,8 +38,10 @@ Public Module Ui
         If fel IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(fel).Throw()
     End Sub
 
+    Private ReadOnly huvudfonster As New List(Of Form5)
     Public ReadOnly Property F5 As Form5
         Get
+            If Not huvudfonster.Contains(Clusterm.My.MyProject.Forms.Form5) Then huvudfonster.Add(Clusterm.My.MyProject.Forms.Form5)
             Return Clusterm.My.MyProject.Forms.Form5
         End Get
     End Property
@@ -52,12 +54,12 @@ Public Module Ui
 
     ' Stänger alla fönster, nollställer det delade tillståndet och byter till en tom katalog.
     Private Sub Nystart()
-        ' Förra testets förbindelse stängs, så att dess lästråd slutar innan nästa test börjar.
-        Dim f5gammal As Form5 = Clusterm.My.MyProject.Forms.m_Form5
-        If f5gammal IsNot Nothing Then
-            CType(GetType(Form5).GetField("clientSocket", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f5gammal), TcpClient).Close()
-            Thread.Sleep(100)
-        End If
+        ' Förra testets förbindelser stängs, så att deras lästrådar slutar innan nästa test börjar.
+        For Each gammal As Form5 In huvudfonster
+            CType(GetType(Form5).GetField("clientSocket", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gammal), TcpClient).Close()
+        Next
+        huvudfonster.Clear()
+        Thread.Sleep(100)
         For Each p As PropertyInfo In GetType(Clusterm.My.MyProject.MyForms).GetProperties()
             If GetType(Form).IsAssignableFrom(p.PropertyType) AndAlso p.CanWrite Then p.SetValue(Clusterm.My.MyProject.Forms, Nothing)
         Next
@@ -97,9 +99,9 @@ Public Module Ui
     Public Sub Rad(ParamArray rader() As String)
         For Each r As String In rader
             inn = inn & r & vbCrLf
+            Assert.True(Vanta(Function() inn = ""))
+            Vanta(Function() False, 30)
         Next
-        Assert.True(Vanta(Function() inn = ""))
-        Vanta(Function() False, 50)
     End Sub
 
     ' Skriver en av programmets filer (path1 & namn) i arbetskatalogen.
