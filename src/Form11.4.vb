@@ -415,10 +415,11 @@ Partial Public Class Form11
             Dim totm As Integer = 0
             Dim n As Integer = 0
             ' Holds at most 10000 entries. More than that raises and shows the error message.
-            Dim temp(10000, 2) As Object
+            Dim temp(10000, 3) As Object
             For n = 1 To loginstatnr
                 temp(n, 1) = loginstat(n, 1)
                 temp(n, 2) = loginstat(n, 2)
+                temp(n, 3) = loginstat(n, 3)
                 If loginstat(n, 2) > totm Then
                     totm = loginstat(n, 2)
                 End If
@@ -436,6 +437,7 @@ Partial Public Class Form11
                         loginstatnr = loginstatnr + 1
                         loginstat(loginstatnr, 1) = temp(n1, 1)
                         loginstat(loginstatnr, 2) = temp(n1, 2)
+                        loginstat(loginstatnr, 3) = temp(n1, 3)
                     End If
                 Next
             Next
