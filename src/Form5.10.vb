@@ -23,15 +23,19 @@ Partial Public Class Form5
         End Try
     End Sub
 
+    ' Snabbkommandoraden, Button3 till Button11.
+    Private Function snabbknappar() As Button()
+        Return {Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11}
+    End Function
+
     ''' <summary>
     ''' Snabbkommandona Button3 till Button11 sparas i snabbval.ini, nycklarna 3 till 11.
     ''' </summary>
     Sub sparasnabbval()
         Try
             Dim ini As New IniFile(path1 & "snabbval.ini")
-            Dim knappar() As Button = {Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11}
             For n As Integer = 0 To 8
-                ini.WriteString("Snabbval", n + 3, knappar(n).Text)
+                ini.WriteString("Snabbval", n + 3, snabbknappar(n).Text)
             Next
         Catch
         End Try
@@ -44,9 +48,8 @@ Partial Public Class Form5
         Try
             If File.Exists(path1 & "snabbval.ini") = False Then Exit Sub
             Dim ini As New IniFile(path1 & "snabbval.ini")
-            Dim knappar() As Button = {Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11}
             For n As Integer = 0 To 8
-                knappar(n).Text = ini.GetString("Snabbval", n + 3, knappar(n).Text)
+                snabbknappar(n).Text = ini.GetString("Snabbval", n + 3, snabbknappar(n).Text)
             Next
         Catch
         End Try
