@@ -4,12 +4,12 @@ Imports System.IO.Ports
 Partial Public Class Form11
     Inherits System.Windows.Forms.Form
 
-    ' Porten till radion. Den öppnas av CommPortSetup och är Nothing när ingen radio är ansluten.
+    ' The radio's port. CommPortSetup opens it; it is Nothing while no radio is connected.
     Dim radioport As SerialPort
 
     ''' <summary>
-    ''' Läser bevakningslistan, ett call eller mönster per rad (SM5ABC, SM*, */P), till filtercall och
-    ''' ListBox1. Saknas filen blir listan tom.
+    ''' Reads the watch list, one call or pattern per line (SM5ABC, SM*, */P), into filtercall and
+    ''' ListBox1. Without the file the list is empty.
     ''' </summary>
     Sub lescallfilter()
         Try
@@ -28,7 +28,7 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Läser inloggningsskriptet, ett kommando per rad, till Logonscript1 och logonscriptnr.
+    ''' Reads the login script, one command per line, into Logonscript1 and logonscriptnr.
     ''' </summary>
     Sub lesloginscript()
         Try
@@ -45,7 +45,7 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Radiomodell, COM-port och hastighet ur cat.ini (sektion Cat, nycklarna 1 till 3).
+    ''' Radio model, COM port and speed from cat.ini (section Cat, keys 1 to 3).
     ''' </summary>
     Sub lescat()
         Try
@@ -59,8 +59,8 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Öppnar radions port med 8 databitar och 2 stoppbitar. Utan vald port, eller om den inte går
-    ''' att öppna, förblir radion oansluten utan meddelande.
+    ''' Opens the radio's port with 8 data bits and 2 stop bits. With no port chosen, or when it
+    ''' cannot be opened, the radio stays unconnected without a message.
     ''' </summary>
     Sub CommPortSetup()
         Try
@@ -75,8 +75,8 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Ställer radion på spottens frekvens (kHz-text, till exempel "14074.0") med CAT-kommandot för
-    ''' radion i ComboBox1. Frekvensen skickas som fyra BCD-byte i enheter om 10 Hz.
+    ''' Tunes the radio to the spot's frequency (kHz text, for example "14074.0") with the CAT command
+    ''' of the radio in ComboBox1. The frequency is sent as four BCD bytes in units of 10 Hz.
     ''' </summary>
     Sub sendradio(ByVal frekvens)
         Try

@@ -11,7 +11,7 @@ Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Listan byggs om varje gång fönstret aktiveras, senaste raden (sendtxt(1)) först.
+    ''' Rebuilds the list each time the window is activated, the latest line (sendtxt(1)) first.
     ''' </summary>
     Private Sub Form4_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try

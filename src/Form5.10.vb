@@ -4,8 +4,8 @@ Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Läser spärrlistan callfilter.txt ("CALL;FREKVENS" per rad, som sparablockfilter skriver) på
-    ''' nytt till callblocked och callblockednr.
+    ''' Reloads the block list callfilter.txt ("CALL;FREQUENCY" per line, as sparablockfilter writes
+    ''' it) into callblocked and callblockednr.
     ''' </summary>
     Sub lesblockfilter()
         Try
@@ -23,13 +23,13 @@ Partial Public Class Form5
         End Try
     End Sub
 
-    ' Snabbkommandoraden, Button3 till Button11.
+    ' The quick-command row, Button3 to Button11.
     Private Function snabbknappar() As Button()
         Return {Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11}
     End Function
 
     ''' <summary>
-    ''' Snabbkommandona Button3 till Button11 sparas i snabbval.ini, nycklarna 3 till 11.
+    ''' Saves the quick commands Button3 to Button11 in snabbval.ini, keys 3 to 11.
     ''' </summary>
     Sub sparasnabbval()
         Try
@@ -42,7 +42,7 @@ Partial Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Läser snabbval.ini. Utan fil behåller knapparna sina texter från designern.
+    ''' Reads snabbval.ini. Without the file the buttons keep their designer captions.
     ''' </summary>
     Sub lessnabbval()
         Try
@@ -56,7 +56,7 @@ Partial Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Hämtar Kp-värdet som Button23 gör och visar det i Label4.
+    ''' Fetches the Kp value as Button23 does and shows it in Label4.
     ''' </summary>
     Sub kpupdate()
         Button23_Click(Button23, EventArgs.Empty)
@@ -82,7 +82,7 @@ Partial Public Class Form5
         Panel1.Visible = True
     End Sub
 
-    ' Larmknapparna döljer sig själva när de klickas, som Button17, Button18 och Button20.
+    ' The alert buttons hide themselves when clicked, like Button17, Button18 and Button20.
     Private Sub Larmknapp_Click(sender As Object, e As EventArgs) Handles Button13.Click, Button14.Click, Button15.Click, Button16.Click
         sender.Visible = False
     End Sub
@@ -90,12 +90,12 @@ Partial Public Class Form5
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
     End Sub
 
-    ' Vakthunden: Timer4 nollställer wd när data kommer och ansluter på nytt efter 1800.
+    ' Watchdog: Timer4 resets wd when data arrives and reconnects after 1800.
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         wd = wd + 1
     End Sub
 
-    ' kollafiltergrid sätter f2 vid en träff i gridfiltret.
+    ' kollafiltergrid sets f2 on a grid filter hit.
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         If f2 = 1 Then
             Button20.Visible = True
@@ -104,9 +104,9 @@ Partial Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Radhanteraren i ve7cc-läge. En CC11-rad (1 frekvens, 2 call, 3 datum, 4 tid, 5 kommentar,
-    ''' 6 spotter) skrivs om till en "DX de"-rad i de kolumner Timer4 läser, och Timer4 hanterar
-    ''' sedan raden som vilken annan rad som helst.
+    ''' Line handler in ve7cc mode. A CC11 line (1 frequency, 2 call, 3 date, 4 time, 5 comment,
+    ''' 6 spotter) is rewritten as a "DX de" line in the columns Timer4 reads, and Timer4 then
+    ''' handles it like any other line.
     ''' </summary>
     Private Sub Timer9_Tick(sender As Object, e As EventArgs) Handles Timer9.Tick
         Try

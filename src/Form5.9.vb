@@ -258,7 +258,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub DataGridView11_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView11.DoubleClick
+    Private Sub DataGridView11_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView9.DoubleClick
         Dim ii, skriv, z As String, rad As Integer, mylng As Integer
         rad = DataGridView9.CurrentRow.Index
         ' A blank first cell ends the handler before anything is blocked.

@@ -2,7 +2,7 @@ Public Class Form6
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            ' Frekvens och call måste finnas, kommentaren får vara tom.
+            ' Frequency and call are needed; the comment may be empty.
             If Trim(TextBox1.Text) = "" Or Trim(TextBox2.Text) = "" Then
                 MsgBox("Fyll i frekvens och call")
                 Exit Sub

@@ -1,7 +1,7 @@
 Public Class Form7
 
     ''' <summary>
-    ''' Anteckningarna läses när fönstret öppnas och sparas när det stängs. Saknas filen blir texten tom.
+    ''' The notes are read when the window opens and saved when it closes. Without the file the text is empty.
     ''' </summary>
     Private Sub Form7_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try

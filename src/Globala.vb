@@ -1,12 +1,12 @@
 ''' <summary>
-''' Delat tillstånd för alla fönster: inställningar, filter, bandplan och inkommande text från noden.
+''' State shared by all windows: settings, filters, band plan and incoming text from the node.
 ''' </summary>
 Module Globala
-    ' Filernas egen sökväg. Den andra kopian av programmet byter till path2 (CheckForExistingInstance).
+    ' The program's file path. A second copy of the program switches to path2 (CheckForExistingInstance).
     Public path1 As String = "c:\contest475\"
     Public path2 As String = "c:\contest475\app2\"
 
-    ' contest475.ini: 1 call, 4 lösenord, 5 server, 6 port, 7 inloggningscall, 8 IPv6
+    ' contest475.ini: 1 call, 4 password, 5 server, 6 port, 7 login call, 8 IPv6
     Public def(8) As Object
     Public installningardxcluster(22) As Object
     Public band(16) As Object
@@ -34,7 +34,7 @@ Module Globala
     Public sendttxnr As Integer
     Public CC11(20) As String
 
-    ' inn samlar texten från noden, wd räknar tysta sekunder (vakthund).
+    ' inn collects the text from the node, wd counts silent seconds (watchdog).
     Public inn As String
     Public wd As Integer
     Public f1 As Integer

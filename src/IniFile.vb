@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' Läser och skriver INI-filer ([sektion] och nyckel=värde) som vanlig text.
+''' Reads and writes INI files ([section] and key=value) as plain text.
 ''' </summary>
 Public Class IniFile
     Private ReadOnly filnamn As String
@@ -16,8 +16,8 @@ Public Class IniFile
         Return New List(Of String)
     End Function
 
-    ' Ger radnumret för nyckeln i sektionen, -1 om den saknas. sektionslut blir raden där nästa
-    ' sektion börjar (eller filens slut), -1 om sektionen saknas.
+    ' Returns the line number of the key in the section, -1 when it is missing. sektionslut becomes
+    ' the line where the next section starts (or the end of the file), -1 when the section is missing.
     Private Function hittanyckel(rader As List(Of String), section As String, key As String, ByRef sektionslut As Integer) As Integer
         Dim isektion As Boolean = False
         sektionslut = -1

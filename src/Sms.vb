@@ -2,7 +2,7 @@ Public Class Sms
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            ' Till är ett telefonnummer eller en mailadress. Avsändare smtp(5), rubrik smtp(16).
+            ' To is a phone number or a mail address. Sender smtp(5), subject smtp(16).
             If Trim(TextBox1.Text) = "" Or Trim(TextBox2.Text) = "" Then
                 MsgBox("Fyll i till och text")
                 Exit Sub

@@ -1,4 +1,4 @@
-' Jobb 4, 6, 7, 8, 9 och 16: DX-spottar sorteras, filtreras, färgas och larmar.
+' Jobs 4, 6, 7, 8, 9 and 16: DX spots are sorted, filtered, coloured and raise alarms.
 Public Class FilterTests
 
     Private Shared Function Smtpfil(port As Integer, ParamArray flaggor() As String) As String()
@@ -102,7 +102,7 @@ Public Class FilterTests
     End Sub
 
     <Fact>
-    Public Sub CallFilter_DoubleClickOnDigitalGridBlocksCall()
+    Public Sub CallFilter_DoubleClickOnCallfilterRowBlocksCall()
         Ui.Kor(Sub()
                    Fil("filtercall.txt", "JA1XYZ")
                    Starta()
@@ -110,6 +110,8 @@ Public Class FilterTests
                    F5.DataGridView9.CurrentCell = F5.DataGridView9.Rows(0).Cells(0)
                    SvaraDialog()
                    Hoj(F5.DataGridView11, EventArgs.Empty, "DoubleClick")
+                   Assert.False(File.Exists(path1 & "callfilter.txt"))
+                   Hoj(F5.DataGridView9, EventArgs.Empty, "DoubleClick")
                    Assert.Equal({"JA1XYZ;14025.0"}, File.ReadAllLines(path1 & "callfilter.txt"))
                    Assert.Equal("JA1XYZ", callblocked(1, 1))
                    Rad(Dxrad("DL1ABC", "14030.0", "JA1XYZ", "again"))

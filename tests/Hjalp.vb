@@ -4,14 +4,14 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 
-' Programmets fönster och timrar hör till en tråd; alla tester körs därför på en och samma tråd.
+' The program's windows and timers belong to one thread, so all tests run on one and the same thread.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module Ui
     Private ReadOnly jobb As New BlockingCollection(Of Action)
     Private trad As Thread
 
-    ' Kör testets kropp på programmets UI-tråd, i en ny tom arbetskatalog.
+    ' Runs the test's body on the program's UI thread, in a new empty working folder.
     Public Sub Kor(kropp As Action)
         If trad Is Nothing Then
             trad = New Thread(Sub()
@@ -52,9 +52,9 @@ Public Module Ui
         End Get
     End Property
 
-    ' Stänger alla fönster, nollställer det delade tillståndet och byter till en tom katalog.
+    ' Closes all windows, resets the shared state and changes to an empty folder.
     Private Sub Nystart()
-        ' Förra testets förbindelser stängs, så att deras lästrådar slutar innan nästa test börjar.
+        ' Closes the previous test's connections so that their reader threads end before the next test starts.
         For Each gammal As Form5 In huvudfonster
             CType(GetType(Form5).GetField("clientSocket", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gammal), TcpClient).Close()
         Next
@@ -79,13 +79,13 @@ Public Module Ui
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bandplan_r1.xml"), path1 & "bandplan_r1.xml")
     End Sub
 
-    ' Startar programmet som användaren gör (Form5 öppnas och läser sina filer).
+    ' Starts the program as the user does (Form5 opens and reads its files).
     Public Sub Starta()
         If Not File.Exists(path1 & "contest475.ini") Then Fil("contest475.ini", "[Settings]", "1=SM5TST", "5=127.0.0.1", "6=7300", "7=SM5TST")
         F5.Show()
     End Sub
 
-    ' Startar programmet, ansluter till noden och loggar in.
+    ' Starts the program, connects to the node and logs in.
     Public Sub Ansluten(nod As Nod)
         Fil("contest475.ini", "[Settings]", "1=SM5TST", "5=127.0.0.1", "6=" & nod.Port, "7=SM5TST")
         F5.Show()
@@ -95,7 +95,7 @@ Public Module Ui
         nod.Mottaget()
     End Sub
 
-    ' Lägger rader från noden i programmets inbuffert och väntar tills Timer4 har hanterat dem.
+    ' Puts lines from the node in the program's input buffer and waits until Timer4 has handled them.
     Public Sub Rad(ParamArray rader() As String)
         For Each r As String In rader
             inn = inn & r & vbCrLf
@@ -104,12 +104,12 @@ Public Module Ui
         Next
     End Sub
 
-    ' Skriver en av programmets filer (path1 & namn) i arbetskatalogen.
+    ' Writes one of the program's files (path1 & namn) in the working folder.
     Public Sub Fil(namn As String, ParamArray rader() As String)
         File.WriteAllLines(path1 & namn, rader)
     End Sub
 
-    ' Låter programmets meddelanden och timrar gå tills villkoret håller, högst ms millisekunder.
+    ' Lets the program's messages and timers run until the condition holds, at most ms milliseconds.
     Public Function Vanta(villkor As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
         Dim sw As Stopwatch = Stopwatch.StartNew()
         Do
@@ -120,7 +120,7 @@ Public Module Ui
         Return villkor()
     End Function
 
-    ' Ett klick, som användarens, även på en kontroll vars flik inte visas.
+    ' A click, as the user's, also on a control whose tab is not shown.
     Public Sub Klicka(kontroll As Object)
         kontroll.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontroll, {EventArgs.Empty})
     End Sub
@@ -129,8 +129,8 @@ Public Module Ui
         kontroll.GetType().GetMethod("On" & handelse, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(kontroll, {e})
     End Sub
 
-    ' Svarar på nästa modala dialog (MsgBox eller InputBox): skriver svaret i dess textruta och
-    ' trycker OK. Dialogens text hamnar i DialogText.
+    ' Answers the next modal dialog (MsgBox or InputBox): writes the answer in its text box and
+    ' presses OK. The dialog's text ends up in DialogText.
     Public DialogText As String
     Public Sub SvaraDialog(Optional svar As String = Nothing)
         DialogText = Nothing
@@ -157,13 +157,13 @@ Public Module Ui
         Return c.Controls.Cast(Of Control).SelectMany(Function(b) {b}.Concat(Alla(b)))
     End Function
 
-    ' Raden som visas längst ned i terminalen.
+    ' The terminal's lines, as DataGridView1 holds them.
     Public Function Terminalrader() As List(Of String)
         Return F5.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList()
     End Function
 
-    ' En DX-rad i nodens kolumner: spotter från 7, frekvens slutar i 24, call från 27,
-    ' kommentar från 40, tid från 71 och lokator från 77.
+    ' A DX line in the node's columns: spotter from 7, frequency ending at 24, call from 27,
+    ' comment from 40, time from 71 and locator from 77.
     Public Function Dxrad(spotter As String, frekvens As String, dxcall As String, kommentar As String, Optional loc As String = "") As String
         Dim rad As String = Space(80)
         Mid(rad, 1) = "DX de " & spotter & ":"
@@ -176,7 +176,7 @@ Public Module Ui
     End Function
 End Module
 
-' Spelar DX-klusternoden: lyssnar på 127.0.0.1 och samlar raderna programmet skickar.
+' Plays the DX-cluster node: listens on 127.0.0.1 and collects the lines the program sends.
 Public Class Nod
     Implements IDisposable
     Private ReadOnly lyssnare As New TcpListener(IPAddress.Loopback, 0)
@@ -225,7 +225,7 @@ Public Class Nod
         End Try
     End Sub
 
-    ' Skickar text till den senast anslutna klienten.
+    ' Sends text to the most recently connected client.
     Public Sub Skicka(rad As String)
         Vanta(Function() Anslutningar > 0)
         Dim b As Byte() = Text.Encoding.Default.GetBytes(rad)
@@ -234,7 +234,7 @@ Public Class Nod
         End SyncLock
     End Sub
 
-    ' Väntar (medan programmet arbetar) på en rad från programmet som uppfyller villkoret.
+    ' Waits (while the program works) for a line from the program that meets the condition.
     Public Function VantaRad(villkor As Func(Of String, Boolean), Optional ms As Integer = 5000) As String
         Dim sw As Stopwatch = Stopwatch.StartNew()
         Dim rad As String = Nothing
@@ -245,7 +245,7 @@ Public Class Nod
         Return Nothing
     End Function
 
-    ' Alla rader som kommit hittills.
+    ' All lines received so far.
     Public Function Mottaget(Optional ms As Integer = 300) As List(Of String)
         Vanta(Function() False, ms)
         Dim lista As New List(Of String)
@@ -266,7 +266,7 @@ Public Class Nod
     End Sub
 End Class
 
-' En liten SMTP-mottagare på 127.0.0.1 som sparar varje brev (mottagare och innehåll).
+' A small SMTP receiver on 127.0.0.1 that keeps every message (recipients and content).
 Public Class SmtpMottagare
     Implements IDisposable
     Private ReadOnly lyssnare As New TcpListener(IPAddress.Loopback, 0)

@@ -1,5 +1,5 @@
-' Jobb 12 och 14: menyernas fönster (Skicka DX spot, Snabbkommandon, Egna anteckningar, Sms),
-' bandplanerna och radion.
+' Jobs 12 and 14: the menus' windows (Skicka DX spot, Snabbkommandon, Egna anteckningar, Sms),
+' the band plans and the radio.
 Public Class MenuTests
 
     <Fact>

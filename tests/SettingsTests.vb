@@ -1,5 +1,5 @@
-' Jobb 6, 8, 9, 10 och 13: inställningsfönstret sparar och läser tillbaka, testmail, bandplan,
-' loginstatistik och call/band-filtrets lista.
+' Jobs 6, 8, 9, 10 and 13: the settings window saves and reads back, test mail, band plan,
+' login statistics and the call/band filter's list.
 Public Class SettingsTests
 
     <Fact>

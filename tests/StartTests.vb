@@ -1,4 +1,4 @@
-' Jobb 1 och 2: start och anslutning till noden.
+' Jobs 1 and 2: start and connection to the node.
 Public Class StartTests
 
     <Fact>

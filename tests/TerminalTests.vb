@@ -1,4 +1,4 @@
-' Jobb 3, 5, 11 och 15: terminalen, övriga radtyper, snabbkommandon, tangenter och klocka.
+' Jobs 3, 5, 11 and 15: the terminal, other line kinds, quick commands, keys and clock.
 Public Class TerminalTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Namespace My.Resources
     ''' <summary>
-    ''' Programmets resurser: filerna under Resources\ och bandplan_r1.xml, inbäddade i programmet.
+    ''' The program's resources: the files under Resources\ and bandplan_r1.xml, embedded in the program.
     ''' </summary>
     Friend Module Resources
         Private Function hamta(ByVal namn As String) As Byte()
