@@ -47,9 +47,9 @@ Public Class Form1
         If installningardxcluster(10) = False Then
             Timer1.Enabled = True
         End If
-        ' Setting 10 equal to "True" hides this form at start.
+        ' Setting 10 equal to "True" hides this form at start, once Load has returned.
         If installningardxcluster(10) = "True" Then
-            Me.Hide()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs)

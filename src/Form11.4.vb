@@ -63,6 +63,7 @@ Partial Public Class Form11
                     End If
 
                 Loop
+                objReader.Close()
             Else
 
                 MsgBox("Hittar inte filen c:\contest475\bandplan_r1.xml")
@@ -121,6 +122,7 @@ Partial Public Class Form11
                 End If
 
             Loop
+            objReader.Close()
         Else
 
             MsgBox("Hittar inte filen c:\contest475\bandplan_r1.xml")
@@ -453,6 +455,7 @@ Partial Public Class Form11
 
         Dim tt As String
         Dim filename As String = path1 & "loginlogg\loginstatbokstav.txt"
+        Form8.ListBox1.Items.Clear()
         For n = 1 To loginstatnr
             tt = loginstat(n, 1)
             ' Pads the name to 15 characters to align the columns. Longer names get no padding,

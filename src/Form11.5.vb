@@ -72,8 +72,8 @@ bb:
         Dim i As Integer
         If e.KeyCode = Keys.Delete Then
             i = MsgBox("Ta bort Grid?", vbOKCancel)
-            ' MsgBox returns 1 when OK is chosen.
-            If i = 1 Then
+            ' MsgBox returns 1 when OK is chosen. With no row selected there is nothing to remove.
+            If i = 1 AndAlso ListBox4.SelectedIndex >= 0 Then
                 ListBox4.Items.RemoveAt(ListBox4.SelectedIndex)
             End If
         End If
@@ -113,8 +113,8 @@ bb:
     End Sub
 
     Private Sub ListBox5_Click(sender As Object, e As EventArgs) Handles ListBox5.Click
-        ' The colour index cycles every 20 list rows.
-        PictureBox1.BackColor = ferg(ListBox5.SelectedIndex Mod 20)
+        ' The colour index cycles every 20 list rows; row 0 shows ferg(1).
+        PictureBox1.BackColor = ferg(ListBox5.SelectedIndex Mod 20 + 1)
     End Sub
 
     Private Sub Button26_Click(sender As Object, e As EventArgs) Handles Button26.Click
@@ -125,8 +125,12 @@ bb:
         Dim nr As Integer
         Dim nr1 As Integer
         Try
+            ' The record is comma-separated, so a comma in a note would shift the later fields.
+            TextBox30.Text = Replace(TextBox30.Text, ",", ";")
+            TextBox31.Text = Replace(TextBox31.Text, ",", ";")
+            TextBox32.Text = Replace(TextBox32.Text, ",", ";")
             For nr = 1 To filtercallbandnr
-                If TextBox29.Text = filtercallband(nr, 1) Then
+                If UCase(TextBox29.Text) = filtercallband(nr, 1) Then
                     ut = UCase(TextBox29.Text) & "," & CheckBox46.Checked & "," & CheckBox47.Checked & "," & CheckBox48.Checked & "," & CheckBox49.Checked & "," & CheckBox50.Checked & "," & CheckBox51.Checked & "," & CheckBox52.Checked & "," & CheckBox53.Checked & "," & CheckBox54.Checked & "," & CheckBox55.Checked & "," & CheckBox56.Checked & "," & CheckBox57.Checked & "," & CheckBox58.Checked & "," & CheckBox59.Checked & "," & CheckBox60.Checked & "," & TextBox30.Text & "," & TextBox31.Text & "," & TextBox32.Text & "," & DateTimePicker1.Value & "," & CheckBox61.Checked
                     filtercallband(nr, 2) = CheckBox46.Checked
                     filtercallband(nr, 3) = CheckBox47.Checked
@@ -163,10 +167,12 @@ bb:
             ' CheckBox60 order, three notes, the expiry date and the alert flag.
             ut = UCase(TextBox29.Text) & "," & CheckBox46.Checked & "," & CheckBox47.Checked & "," & CheckBox48.Checked & "," & CheckBox49.Checked & "," & CheckBox50.Checked & "," & CheckBox51.Checked & "," & CheckBox52.Checked & "," & CheckBox53.Checked & "," & CheckBox54.Checked & "," & CheckBox55.Checked & "," & CheckBox56.Checked & "," & CheckBox57.Checked & "," & CheckBox58.Checked & "," & CheckBox59.Checked & "," & CheckBox60.Checked & "," & TextBox30.Text & "," & TextBox31.Text & "," & TextBox32.Text & "," & DateTimePicker1.Value & "," & CheckBox61.Checked
             ' A call with no matching row is appended to the end of the file, and the file is then
-            ' read back.
+            ' read back. The sorted rows are written and read again, so ListBox6 keeps their order.
             sparanyfiltercallband(ut)
             lescallband()
             sort()
+            updaterafiltercallband()
+            lescallband()
             TextBox29.Text = ""
         Catch
         End Try
@@ -309,10 +315,9 @@ cc:                     nr += 1
             Loop
             r.Close()
             For nr = 1 To filtercallbandnr
-                ' Field 20 is compared with Date.Now.ToString as text, not as a date, so the order
-                ' follows the characters of both strings. A value of five characters or fewer
-                ' means no expiry, and the entry is never bracketed.
-                If filtercallband(nr, 20) < Date.Now.ToString And Len(filtercallband(nr, 20)) > 5 Then
+                ' Field 20 is read as a date and compared with Date.Now. A value of five characters
+                ' or fewer means no expiry, and the entry is never bracketed.
+                If Len(filtercallband(nr, 20)) > 5 AndAlso CDate(filtercallband(nr, 20)) < Date.Now Then
                     If filtercallband(nr, 21) = "True" Then
                         ListBox6.Items.Add("!!!" & "(((((" & filtercallband(nr, 1) & ")))))")
                     Else
@@ -328,6 +333,7 @@ cc:                     nr += 1
                 ping = ""
             Next
         Catch
+            If r IsNot Nothing Then r.Close()
         End Try
 
     End Sub
@@ -395,8 +401,7 @@ cc:                     nr += 1
         ' it.
         If filtercallband(nr, 21) = "" Then filtercallband(nr, 21) = "False"
         CheckBox61.Checked = filtercallband(nr, 21)
-        ' This test compares real DateTime values, unlike the text comparison used when the list
-        ' is built.
+        ' This test compares real DateTime values, as the list does when it is built.
         If DateTimePicker1.Value < Date.Now Then
             TextBox29.BackColor = Color.Red
         Else

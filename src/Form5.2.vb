@@ -167,7 +167,7 @@ Partial Public Class Form5
             Else
                 DataGridView9.CellBorderStyle = DataGridViewCellBorderStyle.None
             End If
-            DataGridView8.Rows.Add(xA)
+            DataGridView9.Rows.Add(xA)
 
             DataGridView11.Columns.Add(Text, "Digital Spot")
             DataGridView11.Columns(0).Width = 900

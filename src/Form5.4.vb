@@ -259,8 +259,8 @@ l0:
     Private Sub DataGridView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView2.DoubleClick
         Dim frekvens As String
         Dim mode As String
-        ' CurrentRow is Nothing when the grid has no current row, so this handler needs one to
-        ' exist.
+        ' CurrentRow is Nothing when the grid has no current row, and then nothing is sent.
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Dim i As Integer = DataGridView2.CurrentRow.Index
 
         ' Column 2 holds the frequency text that is sent to the radio.

@@ -127,7 +127,7 @@ Partial Public Class Form5
                 Dim p1 As Integer
                 p1 = InStr(xcall, ":")
                 Dim p11 As Integer
-                p11 = InStr(xcall, "de")
+                p11 = InStr(xcall, chatgroup & " de ") + Len(chatgroup) + 1
                 Dim kom = Trim(Mid(xcall, p1 + 2, 5))
                 ' call1 is the text between "de " and the first colon.
                 Dim call1 = Trim(Mid(xcall, p11 + 3, p1 - p11 - 3))
@@ -523,7 +523,7 @@ saknasfrq:
                     End If
                 Case "ANN"
                     DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSeaGreen
-                    DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(0).Style.ForeColor = Color.Black
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "TALK"
                     DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
@@ -534,7 +534,7 @@ saknasfrq:
                     DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSkyBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "CHAT"
-                    DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(0).Style.BackColor = Color.LemonChiffon
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LemonChiffon
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "NEWMAIL"
                     DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Yellow

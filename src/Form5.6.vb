@@ -22,14 +22,16 @@ Partial Public Class Form5
         For i = 1 To 2
             i = 1
             serverStream = clientSocket.GetStream
-            If clientSocket.Connected = True Then
+            ' Read is called only when bytes are waiting, so a silent link does not block the
+            ' window.
+            Dim k As Integer = 0
+            If clientSocket.Connected = True AndAlso clientSocket.Available > 0 Then
                 buffSize = clientSocket.ReceiveBufferSize
-                serverStream.Read(inStream, 0, buffSize)
+                k = serverStream.Read(inStream, 0, buffSize)
             End If
             ' Encoding.Default is the system ANSI code page, so Swedish letters sent in that code
-            ' page decode as letters. The whole array is decoded, not just the bytes that Read
-            ' returned.
-            returndata = Encoding.Default.GetString(inStream)
+            ' page decode as letters. Only the bytes that Read returned are decoded.
+            returndata = Encoding.Default.GetString(inStream, 0, k)
             readData = returndata
             ' Each chunk is appended to inn, so text keeps its arrival order across ticks.
             inn = inn & returndata
@@ -45,14 +47,15 @@ Err_Handler:
         infiniteCounter = 1
 
         Do
-            infiniteCounter = 1
             serverStream = clientSocket.GetStream
             Dim inStream(100024) As Byte
-            buffSize = clientSocket.ReceiveBufferSize
-            serverStream.Read(inStream, 0, buffSize)
-            ' This tick decodes as ASCII, which turns every byte above 127 into '?'. It differs
-            ' from Timer5, which uses the ANSI code page.
-            returndata = ASCIIEncoding.ASCII.GetString(inStream)
+            Dim k As Integer = 0
+            If clientSocket.Available > 0 Then
+                buffSize = clientSocket.ReceiveBufferSize
+                k = serverStream.Read(inStream, 0, buffSize)
+            End If
+            ' Decoded with the ANSI code page, as in Timer5.
+            returndata = Encoding.Default.GetString(inStream, 0, k)
             inn = inn & returndata
             infiniteCounter = infiniteCounter + 1
 

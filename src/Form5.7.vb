@@ -111,6 +111,9 @@ Partial Public Class Form5
                 Dim sUsername As String = smtp(3)
                 Dim sPassword As String = smtp(4)
 
+                spot = Replace(spot, ">", " ")
+                spot = Replace(spot, "<", " ")
+
                 If sUsername <> "" And sPassword <> "" Then
                     SmtpMail.Credentials = New System.Net.NetworkCredential(sUsername, sPassword)
                 End If
@@ -372,16 +375,22 @@ Partial Public Class Form5
 
         ' The state is a bit set; a non-zero result of the And means the Selected bit is on.
         If Convert.ToBoolean(e.State And DrawItemState.Selected) Then
-            ' A new bold font is built on every paint from the control's font name and size.
+            ' A new bold font is built on every paint from the control's font name and size, and
+            ' released after drawing.
             Dim _FontBold As Font = New Font(Me.TabControl1.Font.Name, Me.TabControl1.Font.Size, FontStyle.Bold)
 
             e.Graphics.DrawString(_TabPage.Text, _FontBold, blueBrush, _TabRect, _StringFlags)
+            _FontBold.Dispose()
         Else
             e.Graphics.DrawString(_TabPage.Text, e.Font, blackBrush, _TabRect, _StringFlags)
         End If
 
         blackBrush.Dispose()
         redBrush.Dispose()
+        orangeBrush.Dispose()
+        blueBrush.Dispose()
+        orangeYellowBrush.Dispose()
+        _StringFlags.Dispose()
     End Sub
 
     Private Sub Button19_Click_4(sender As Object, e As EventArgs)

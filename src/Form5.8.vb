@@ -116,9 +116,9 @@ nastarad:
             Dim sr1 As StreamWriter
             Dim filnamn As String
             datum = Date.Now.Date
-            ' One file per day, named from the date's string form in the current culture.
+            ' One file per day, named from the date as year-month-day whatever the culture.
             ' Appending adds every login of that day to the same file.
-            filnamn = path1 & "loginlogg\logdat\" & datum & ".txt"
+            filnamn = path1 & "loginlogg\logdat\" & datum.ToString("yyyy-MM-dd") & ".txt"
             sr1 = New StreamWriter(filnamn, True)
             sr1.WriteLine(cal & "," & Date.Now)
             sr1.Close()

@@ -260,6 +260,7 @@ Partial Public Class Form5
 
     Private Sub DataGridView11_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView9.DoubleClick
         Dim ii, skriv, z As String, rad As Integer, mylng As Integer
+        If DataGridView9.CurrentRow Is Nothing Then Exit Sub
         rad = DataGridView9.CurrentRow.Index
         ' A blank first cell ends the handler before anything is blocked.
         skriv = Trim(DataGridView9.Rows(rad).Cells(0).Value)

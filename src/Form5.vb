@@ -127,8 +127,9 @@ Partial Public Class Form5
                 Timer1.Enabled = True
             End If
 
+            ' The window is hidden once Load has returned; a Hide during Load does not last.
             If installningardxcluster(10) = "True" Then
-                Me.Hide()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
             End If
             lesloginstat()
             ' Timer4 and Timer9 are kept mutually exclusive. Flag 19 also makes korloginscript
@@ -172,6 +173,8 @@ Partial Public Class Form5
     Sub connect()
 
         Try
+            ' A connection that is still open is closed first, so its reader thread ends.
+            If clientSocket IsNot Nothing Then clientSocket.Close()
             clientSocket = New System.Net.Sockets.TcpClient
             clientSocket = New System.Net.Sockets.TcpClient
             ' def(8) set to True selects an IPv6 socket in place of the default client.
@@ -197,6 +200,8 @@ Partial Public Class Form5
 
     End Sub
     Private Sub getMessage()
+        ' The thread reads only the connection it was started for.
+        Dim sock As System.Net.Sockets.TcpClient = clientSocket
 
         Try
             Dim i As Integer
@@ -207,12 +212,12 @@ Partial Public Class Form5
             For i = 1 To 2
 
                 ' Setting i back to 1 on every pass keeps the loop reading until the stream
-                ' throws, and the Catch then clears inn.
+                ' throws, and the Catch then clears inn unless connect has replaced the connection.
                 i = 1
-                serverStream = clientSocket.GetStream()
+                serverStream = sock.GetStream()
 
-                If (clientSocket.Connected) Then
-                    Dim RecSize As Integer = clientSocket.ReceiveBufferSize
+                If (sock.Connected) Then
+                    Dim RecSize As Integer = sock.ReceiveBufferSize
                     Dim k As Integer = serverStream.Read(bytesFrom, 0, bytesFrom.Length)
                     ' Encoding.Default is the system ANSI code page. send encodes with the same
                     ' page, so both directions match.
@@ -228,7 +233,8 @@ Partial Public Class Form5
             End If
 
         Catch
-            inn = Nothing
+            ' A connection that connect has replaced leaves inn to the new one.
+            If sock Is clientSocket Then inn = Nothing
         End Try
 
 
@@ -320,7 +326,7 @@ L0:
             Case Keys.Up
                 ' sendtxt(1) holds the newest sent line. Up walks to older entries and Down walks
                 ' back toward 0.
-                If sendttxnr < 11 Then
+                If sendttxnr < 10 Then
                     sendttxnr = sendttxnr + 1
                     TextBox1.Text = sendtxt(sendttxnr)
                 End If

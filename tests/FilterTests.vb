@@ -2,7 +2,7 @@
 Public Class FilterTests
 
     Private Shared Function Smtpfil(port As Integer, ParamArray flaggor() As String) As String()
-        Return {"[smtp]", "1=127.0.0.1", "2=" & port, "5=clusterm@test", "6=larm@test", "16=DX larm", "17=False"}.Concat(flaggor).ToArray()
+        Return {"[smtp]"}.Concat(flaggor).Concat({"1=127.0.0.1", "2=" & port, "5=clusterm@test", "6=larm@test", "16=DX larm", "17=False"}).ToArray()
     End Function
 
     <Fact>
@@ -125,11 +125,11 @@ Public Class FilterTests
                    Using smtp As New SmtpMottagare
                        Dim band As String = String.Join(",", Enumerable.Range(2, 15).Select(Function(k) If(k = 11, "True", "False")))
                        Fil("Clustermail\call.txt", "JA1XYZ," & band & ",dx@test,clusterm@test,Larm,,True")
-                       Fil("smtp.ini", Smtpfil(smtp.Port, "7=True"))
+                       Fil("smtp.ini", Smtpfil(smtp.Port, "7=True", "17=True"))
                        Starta()
                        Rad(Dxrad("DL1ABC", "7010.0", "JA1XYZ", "40 m"))
                        Assert.Null(F5.DataGridView9.Rows(0).Cells(0).Value)
-                       Rad(Dxrad("DL1ABC", "14074.0", "JA1XYZ", "20 m"))
+                       Rad(Dxrad("DL1ABC", "14074.0", "JA1XYZ", "<b>20 m</b>"))
                        Assert.Contains("JA1XYZ", CStr(F5.DataGridView9.Rows(0).Cells(0).Value))
                        Assert.Equal(Color.IndianRed, F5.DataGridView1.Rows(F5.DataGridView1.RowCount - 2).Cells(0).Style.BackColor)
                        Assert.True(Clusterm.My.MyProject.Forms.Form13.Visible)
@@ -137,6 +137,8 @@ Public Class FilterTests
                        Dim brev As String = smtp.VantaBrev()
                        Assert.Contains("dx@test", brev)
                        Assert.Contains("PRIO 1", brev)
+                       Assert.Contains("<html>", brev)
+                       Assert.DoesNotContain("<b>20", brev)
                    End Using
                End Sub)
     End Sub
@@ -171,6 +173,9 @@ Public Class FilterTests
                    Assert.Equal(0, f2)
                    F5.TabControl1.SelectedIndex = 15
                    Assert.False(F5.Button20.Visible)
+                   SvaraDialog()
+                   Hoj(F11.ListBox4, New KeyEventArgs(Keys.Delete), "KeyDown")
+                   Assert.Equal(2, F11.ListBox4.Items.Count)
                End Sub)
     End Sub
 

@@ -213,6 +213,9 @@ Public Class Nod
         End Get
     End Property
 
+    ' Connections that the program has closed.
+    Public Stangda As Integer
+
     Private Sub Las(k As TcpClient)
         Try
             Dim r As New StreamReader(k.GetStream(), Text.Encoding.Default)
@@ -223,6 +226,7 @@ Public Class Nod
             Loop
         Catch
         End Try
+        Interlocked.Increment(Stangda)
     End Sub
 
     ' Sends text to the most recently connected client.

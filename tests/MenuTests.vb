@@ -108,6 +108,8 @@ Public Class MenuTests
                        Fil("cat.ini", "[Cat]", "1=FT-817", "2=COM3", "3=9600")
                        Starta()
                        Rad(Dxrad("SM5AAA", "14074.0", "JA1XYZ", "ft8"))
+                       F5.DataGridView2.CurrentCell = Nothing
+                       Hoj(F5.DataGridView2, EventArgs.Empty, "DoubleClick")
                        F5.DataGridView2.CurrentCell = F5.DataGridView2.Rows(0).Cells(1)
                        Dim radio = Function(n As Integer)
                                        Vanta(Function() New FileInfo("radio.bin").Length >= n, 3000)

@@ -62,7 +62,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub BandPlanList_AndLoginStatisticsSortAndLetterList()
+    Public Sub BandPlanList_LoginStatisticsSortLetterListAndColourList()
         Ui.Kor(Sub()
                    Fil("loginlogg\loginstat.txt", "SM5AAA,2,2026-12-01 10:00:00", "SM6BBB,7,2026-12-02 10:00:00", "SM7CCC,4")
                    Starta()
@@ -78,6 +78,10 @@ Public Class SettingsTests
                    Assert.Equal(3, bokstav.ListBox1.Items.Count)
                    Assert.StartsWith("SM6BBB         " & vbTab & "7", CStr(bokstav.ListBox1.Items(0)))
                    Assert.Equal(3, File.ReadAllLines(path1 & "loginlogg\loginstatbokstav.txt").Length)
+                   Klicka(F11.Button24)
+                   F11.ListBox5.SelectedIndex = 0
+                   Klicka(F11.ListBox5)
+                   Assert.Equal(Color.Aqua, F11.PictureBox1.BackColor)
                End Sub)
     End Sub
 
@@ -106,11 +110,20 @@ Public Class SettingsTests
                    rad = File.ReadAllLines(path1 & "Clustermail\call.txt").Single()
                    Assert.StartsWith("SM7ABC,False,False,False,False,False,False,False,False,False,False,False,True,", rad)
                    Assert.Equal({"!!!SM7ABC"}, F11.ListBox6.Items.Cast(Of String))
+                   F11.TextBox29.Text = "dl1abc"
+                   F11.TextBox32.Text = "DX, nytt land"
+                   F11.CheckBox61.Checked = False
+                   Klicka(F11.Button26)
+                   Assert.Equal({"DL1ABC", "!!!SM7ABC"}, F11.ListBox6.Items.Cast(Of String))
                    F11.ListBox6.SelectedIndex = 0
+                   Klicka(F11.ListBox6)
+                   Assert.Equal("DL1ABC", F11.TextBox29.Text)
+                   Assert.Equal("DX; nytt land", F11.TextBox32.Text)
+                   F11.ListBox6.SelectedIndex = 1
                    SvaraDialog()
                    Hoj(F11.ListBox6, New KeyEventArgs(Keys.Delete), "KeyDown")
-                   Assert.Empty(File.ReadAllLines(path1 & "Clustermail\call.txt"))
-                   Assert.Empty(F11.ListBox6.Items)
+                   Assert.StartsWith("DL1ABC,", File.ReadAllLines(path1 & "Clustermail\call.txt").Single())
+                   Assert.Equal({"DL1ABC"}, F11.ListBox6.Items.Cast(Of String))
                End Sub)
     End Sub
 End Class

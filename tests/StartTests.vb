@@ -5,8 +5,9 @@ Public Class StartTests
     Public Sub Start_ReadsSavedServerAndSettingsFiles()
         Ui.Kor(Sub()
                    Fil("contest475.ini", "[Settings]", "5=node.test", "6=7301", "7=SM5TST")
-                   Fil("installningardxcluster.ini", "[Settings]", "2=30", "4=10")
+                   Fil("installningardxcluster.ini", "[Settings]", "2=30", "4=10", "10=True")
                    F5.Show()
+                   Assert.True(Vanta(Function() Not F5.Visible))
                    Assert.Equal("node.test", F11.TextBox7.Text)
                    Assert.Equal("7301", F11.TextBox8.Text)
                    Assert.False(F11.Visible)
@@ -58,6 +59,10 @@ Public Class StartTests
                        Assert.Equal("14025.0", F5.DataGridView2.Rows(0).Cells(2).Value)
                        Assert.Equal("SM5AAA", F5.DataGridView2.Rows(0).Cells(4).Value)
                        Assert.Contains(spot, Terminalrader())
+                       Klicka(F5.Button1)
+                       Assert.True(Vanta(Function() nod.Stangda = 1 And nod.Anslutningar = 2))
+                       nod.Skicka("login: ")
+                       Assert.NotNull(nod.VantaRad(Function(r) r = "SM5TST"))
                    End Using
                End Sub)
     End Sub

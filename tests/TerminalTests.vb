@@ -40,7 +40,14 @@ Public Class TerminalTests
                    Assert.Equal("logged out", F5.DataGridView6.Rows(0).Cells(2).Value)
                    Assert.Equal("SM6ABC ", F5.DataGridView6.Rows(1).Cells(1).Value)
                    Assert.StartsWith("SM6ABC,2,", File.ReadAllText(path1 & "loginlogg\loginstat.txt"))
-                   Assert.Equal(2, File.ReadAllLines(path1 & "loginlogg\logdat\" & Date.Now.Date & ".txt").Length)
+                   Dim kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Try
+                       Rad("User SM8ABC has logged in")
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = kultur
+                   End Try
+                   Assert.Equal(3, File.ReadAllLines(path1 & "loginlogg\logdat\" & Date.Now.ToString("yyyy-MM-dd") & ".txt").Length)
                    Rad("New mail has arrived for you")
                    Assert.Equal(Color.Yellow, F5.DataGridView1.Rows(F5.DataGridView1.RowCount - 2).Cells(0).Style.BackColor)
                End Sub)
