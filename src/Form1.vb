@@ -12,8 +12,6 @@ Public Class Form1
                       MessageBoxButtons.OK,
                       MessageBoxIcon.Exclamation)
             End
-            Application.Exit()
-            End
         End If
     End Sub
     Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -62,13 +60,11 @@ Public Class Form1
     ' Läser in default inställningar
         Dim inifiledef As New IniFile("c:\contest475\contest475.ini")
         Dim i As Integer
-        Dim inidefaultstring As String
         If My.Computer.FileSystem.FileExists("c:\contest475\contest475.ini") Then
             ' Reads keys 1 to 7 of section Settings into def(1) to def(7); without the file, def
             ' keeps its earlier values.
             For i = 1 To 7
-                inifiledef.GetString("Settings", i, def(i))
-                def(i) = inifiledef.GetString("Settings", i, inidefaultstring)
+                def(i) = inifiledef.GetString("Settings", i, Nothing)
             Next
             ' "nouser" opens Form5 in terminal mode 1 with TextBox4 disabled.
             If def(1) = "nouser" Then

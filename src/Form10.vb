@@ -14,10 +14,8 @@ Public Class Form10
     ''' </summary>
     Private Sub Form10_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
-        Dim Path As String
         Dim line As String
         Dim pos As Integer
-        Path = "test.txt"
         ListBox1.Items.Clear()
         Dim strmReader As System.IO.StreamReader = IO.File.OpenText("C:\contest475\loginlogg\loginstatbokstav.txt")
         line = strmReader.ReadLine

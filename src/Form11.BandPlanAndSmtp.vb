@@ -135,7 +135,7 @@ Partial Public Class Form11
     Private Sub Button10_Click_2(sender As Object, e As EventArgs) Handles Button10.Click
         ListBox3.Items.Clear()
         Dim b As String
-        For n As Object = 1 To bandplannr
+        For n As Integer = 1 To bandplannr
             b = ""
             For n1 As Integer = 1 To 5
                 b = b & "  " & bandplan(n, n1)
@@ -273,15 +273,13 @@ Partial Public Class Form11
 
     Sub lessmtp()
         Dim i As Integer
-        Dim str As Integer
         Try
             Dim inifil As New IniFile(path1 & "smtp.ini")
             If My.Computer.FileSystem.FileExists(path1 & "smtp.ini") = True Then
                 ' A missing file keeps the current smtp values, which are still copied to the
                 ' controls below.
                 For i = 1 To 17
-                    inifil.GetString("smtp", i, smtp(i))
-                    smtp(i) = inifil.GetString("smtp", i, str)
+                    smtp(i) = inifil.GetString("smtp", i, 0)
                 Next
             End If
 
@@ -315,7 +313,7 @@ Partial Public Class Form11
     End Sub
 
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
-        Form5.sendmailport(("TEST SPOT  DX  <> N0CALL !!!!"), (" Testcal "))
+        Form5.sendmailport("TEST SPOT  DX  <> N0CALL !!!!", " Testcal ")
     End Sub
 
     Private Sub Button18_Click(sender As Object, e As EventArgs)

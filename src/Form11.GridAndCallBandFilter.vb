@@ -20,14 +20,12 @@ Partial Public Class Form11
         Dim res As String
         Dim nr1 As Integer
 ' Any error jumps to the end, and whatever entries were read before it are kept.
-ba:     On Error GoTo bb
+        On Error GoTo bb
         ListBox4.Items.Clear()
         gridfilternr = 0
-        nr1 = 0
         If My.Computer.FileSystem.FileExists(path1 & "gridfilter.ini") = True Then
 
             For nr1 = 1 To 500
-                ini.GetString("Grid", nr1, gridfilter(nr1))
                 ' A key that is not present returns the default "0", and that value is how a
                 ' missing key is recognised.
                 res = ini.GetString("Grid", nr1, 0)
@@ -35,7 +33,7 @@ ba:     On Error GoTo bb
                     ' Found entries are packed into gridfilter starting at 1, so gaps between keys
                     ' in the file close up.
                     gridfilternr += 1
-                    gridfilter(gridfilternr) = ini.GetString("Grid", nr1, 0)
+                    gridfilter(gridfilternr) = res
                     ListBox4.Items.Add(gridfilter(gridfilternr))
                 End If
             Next
@@ -94,13 +92,10 @@ bb:
         For nr1 = 1 To 20
             ListBox5.Items.Add(ferg(nr1))
         Next
-        Dim ut As String
     End Sub
 
     Private Sub Button25_Click(sender As Object, e As EventArgs) Handles Button25.Click
-        Dim nr As Integer
         Dim nr1 As Integer
-        Dim ut As String
         ListBox5.Items.Clear()
         For nr1 = 1 To ListBox1.Items.Count - 1
             ' The prefix repeats every 20 rows, so row 21 shows as 1.
@@ -123,7 +118,6 @@ bb:
     Sub spara()
         Dim ut As String
         Dim nr As Integer
-        Dim nr1 As Integer
         Try
             ' The record is comma-separated, so a comma in a note would shift the later fields.
             TextBox30.Text = Replace(TextBox30.Text, ",", ";")
@@ -211,7 +205,7 @@ bb:
 
 
     Sub sort()
-ab:     Try
+        Try
             Dim nr As Integer
             Dim ut As String
             Dim nr1 As Integer
@@ -276,7 +270,7 @@ ab:     Try
         Dim ut As String
         Dim inl As String
         Dim nr As Integer
-        Dim nr1 As Integer, ping As String
+        Dim nr1 As Integer
         Dim r As StreamReader
 
         file1 = path1 & "Clustermail\call.txt"
@@ -285,7 +279,7 @@ ab:     Try
         Try
             ' The row count is reset before reading, so each load rebuilds the rows from 1.
             filtercallbandnr = 0
-ba:         r = New IO.StreamReader(file1)
+            r = New IO.StreamReader(file1)
             inl = r.ReadLine
             ut = inl
 ' Once ReadLine returns Nothing, the next pass sets ut to Nothing, the test fails and the loop
@@ -330,7 +324,6 @@ cc:                     nr += 1
                         ListBox6.Items.Add(filtercallband(nr, 1))
                     End If
                 End If
-                ping = ""
             Next
         Catch
             If r IsNot Nothing Then r.Close()

@@ -51,18 +51,15 @@ Partial Public Class Form11
 
 
         Dim IniFile1 As New IniFile(path1 & "installningardxcluster.ini")
-        Dim Temp As Integer
-        Dim farg As Color = ColorTranslator.FromHtml("#FFCC66")
 
         ' With no file, the controls show whatever installningardxcluster already holds.
         If My.Computer.FileSystem.FileExists(path1 & "installningardxcluster.ini") = True Then
             ' Keys "1" to "22" in section Settings map to installningardxcluster(1) to (22); this
             ' order must match the save loop and the control assignments.
             For k = 1 To 22
-                IniFile1.GetString("Settings", CStr(k), installningardxcluster(k))
-                ' Temp is never assigned, so a missing key reads as "0", which gives False for a
-                ' check box and is raised by the clamps below.
-                installningardxcluster(k) = IniFile1.GetString("Settings", CStr(k), CStr(Temp))
+                ' A missing key reads as "0", which gives False for a check box and is raised by
+                ' the clamps below.
+                installningardxcluster(k) = IniFile1.GetString("Settings", CStr(k), "0")
             Next
         End If
 
@@ -266,12 +263,10 @@ hell1:
         On Error GoTo hell1
 
         Dim IniFile1 As New IniFile(path1 & "filterdxcluster.ini")
-        Dim Temp As Integer
         If My.Computer.FileSystem.FileExists(path1 & "filterdxcluster.ini") = True Then
             For k = 1 To 16
-                IniFile1.GetString("Filter", CStr(k), band(k))
                 ' A missing key reads as "0", which turns that band's check box off.
-                band(k) = IniFile1.GetString("Filter", CStr(k), CStr(Temp))
+                band(k) = IniFile1.GetString("Filter", CStr(k), "0")
 
             Next
         End If

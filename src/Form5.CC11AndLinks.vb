@@ -215,14 +215,13 @@ Partial Public Class Form5
     ''' Errors are ignored.
     ''' </summary>
     Public Sub lesfillankar()
-        Dim i As IniFile, ii As Integer, uu As Integer
+        Dim i As IniFile, ii As Integer
         Try
             i = New IniFile(path1 & "lankar.ini")
             If My.Computer.FileSystem.FileExists(path1 & "lankar.ini") Then
                 ii = 1
                 Do Until ii > 50
-                    Call i.GetString("Lankar", ii, smtp(ii))
-                    lankar(ii) = i.GetString("Lankar", ii, uu)
+                    lankar(ii) = i.GetString("Lankar", ii, 0)
                     ii = ii + 1
                 Loop
             End If

@@ -10,7 +10,6 @@ Partial Public Class Form5
             Dim tr As Integer
             Dim h As Integer
             Dim band As Integer
-            tr = 0
             ' Maps the spot frequency to a filter column, 2 through 16. Val reads the kHz text
             ' ("14074.0") whatever the culture. Both ends of each range count, so 14074 falls in
             ' 13999 To 14351 and selects column 11.
@@ -191,7 +190,6 @@ Partial Public Class Form5
         Try
             Dim tr As Integer
             Dim h As Integer
-            tr = 0
 
             For tr = 1 To gridfilternr
                 h = InStr(Trim(Globala.gridfilter(tr)), "*")
@@ -258,7 +256,6 @@ l0:
     End Sub
     Private Sub DataGridView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView2.DoubleClick
         Dim frekvens As String
-        Dim mode As String
         ' CurrentRow is Nothing when the grid has no current row, and then nothing is sent.
         If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Dim i As Integer = DataGridView2.CurrentRow.Index

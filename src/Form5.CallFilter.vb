@@ -39,10 +39,10 @@ Partial Public Class Form5
 
             ' The star's position picks the pattern type: 1 means suffix, above 1 means prefix,
             ' and 0 means the whole call must match exactly.
-            l = InStr(Trim(CStr(filtercall(i))), "*")
+            l = InStr(Trim(filtercall(i)), "*")
             If l > 0 Then
                 If l = 1 Then
-                    kk = Trim(Len(cal))
+                    kk = Len(cal)
                     maxcall = Len(Trim(filtercall(i))) - 1
                     mincall = kk - maxcall
                     If mincall < 0 Then mincall = 0
@@ -87,7 +87,7 @@ Partial Public Class Form5
                 Else
                     ' Only the l-1 characters before the star are compared. Anything after the
                     ' star is ignored.
-                    If Mid(Trim(CStr(filtercall(i))), 1, l - 1) = Mid(Trim(cal), 1, l - 1) Then
+                    If Mid(Trim(filtercall(i)), 1, l - 1) = Mid(Trim(cal), 1, l - 1) Then
                         f1 = 1
                         rotate9()
 
@@ -122,7 +122,7 @@ Partial Public Class Form5
                     End If
                 End If
             Else
-                If Trim(CStr(filtercall(i))) = Trim(CStr(cal)) Then
+                If Trim(filtercall(i)) = Trim(CStr(cal)) Then
                     f1 = 1
                     rotate9()
 

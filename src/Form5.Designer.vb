@@ -4,10 +4,7 @@ Partial Class Form5
 
 #Region "Windows Form Designer generated code "
 	Private serverStream As System.Net.Sockets.NetworkStream
-	Private readData As String
 	Private infiniteCounter As Integer
-	Public nr As Integer
-	Public fel As Integer
 	Private components As System.ComponentModel.IContainer
 	Friend WithEvents Label4 As System.Windows.Forms.Label
 	Friend WithEvents DataGridView4 As System.Windows.Forms.DataGridView

@@ -9,7 +9,6 @@ Partial Public Class Form5
     Sub formupdate()
         Try
             Dim xA As Integer
-            Dim yA As Integer
             Dim tot As Integer
             ' Fixed row count for every grid except the terminal, whose row count comes from the
             ' settings.
@@ -557,7 +556,6 @@ Partial Public Class Form5
     ''' </summary>
     Public Sub rotate12()
         Try
-            Dim flag As Integer = 0
             Dim index As Integer
             Dim ap As Integer
             ap = DataGridView12.RowCount - 1

@@ -15,7 +15,6 @@ Partial Public Class Form5
             For n = 1 To loginstatnr
 
                 If loginstat(n, 1) = logincall Then
-                    loginstat(n, 1) = logincall
                     ' The count is held as text after loading from file, so it is converted before
                     ' adding one.
                     loginstat(n, 2) = CDbl(loginstat(n, 2)) + 1
@@ -39,8 +38,8 @@ visat:
 
     Sub lesloginstat()
         Dim sr1 As StreamReader
-        Dim s1, s1s As String
-        Dim r, rs As Integer
+        Dim s1s As String
+        Dim r As Integer
         Dim filnamn As String
 
 
@@ -50,8 +49,7 @@ visat:
             ' Reset before reading, so a reload replaces the table instead of adding to it.
             loginstatnr = 0
             sr1 = New StreamReader(filnamn)
-            s1 = sr1.ReadLine
-            s1s = s1
+            s1s = sr1.ReadLine
             Do Until s1s Is Nothing
                 loginstatnr = loginstatnr + 1
                 r = InStr(s1s, ",")
@@ -71,12 +69,9 @@ visat:
                     loginstat(loginstatnr, 3) = s1s
 nastarad:
                 End If
-                s1 = sr1.ReadLine
-
-                s1s = s1
+                s1s = sr1.ReadLine
             Loop
             sr1.Close()
-            Console.ReadLine()
         Catch
             ' A missing file or folder lands here. Creating the folder lets later saves succeed.
             If Not Directory.Exists(path1 & "loginlogg\") Then
@@ -133,10 +128,8 @@ nastarad:
 
     Sub sparalognode(cal)
         Try
-            Dim datum As DateTime
             Dim sr1 As StreamWriter
             Dim filnamn As String
-            datum = Date.Now.Date
             filnamn = path1 & "loginlogg\lognode\nodelog.txt"
             sr1 = New StreamWriter(filnamn, True)
             sr1.WriteLine(cal & "," & Date.Now)
@@ -149,10 +142,8 @@ nastarad:
     End Sub
     Sub sparalogegennod(cal)
         Try
-            Dim datum As DateTime
             Dim sr1 As StreamWriter
             Dim filnamn As String
-            datum = Date.Now.Date
             filnamn = path1 & "loginlogg\log_spot_egennod.txt"
             sr1 = New StreamWriter(filnamn, True)
             sr1.WriteLine(cal & "," & Date.Now)

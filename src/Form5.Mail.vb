@@ -15,7 +15,6 @@ Partial Public Class Form5
 
         'Skickar varje spot enskilt och vänta ej på vidare spottar
 
-        Dim antal As Integer
         Try
 
             ' Host, port, sender and recipient must all be non-empty; if any is missing the spot
@@ -47,7 +46,6 @@ Partial Public Class Form5
                 SmtpMail.Port = smtp(2)
                 SmtpMail.Host = smtp(1)
 
-                mail = New MailMessage()
                 mail.From = New MailAddress(smtp(5))
                 mail.To.Add(smtp(6))
                 mail.Subject = smtp(16)
@@ -98,7 +96,6 @@ Partial Public Class Form5
     ''' </summary>
     Public Sub sendmailcallband(till, from, head, spot, band)
 
-        Dim antal As Integer
         Try
 
             If smtp(1) = "" Or smtp(2) = "" Or smtp(5) = "" Or smtp(6) = "" Then
@@ -121,7 +118,6 @@ Partial Public Class Form5
                 SmtpMail.Port = smtp(2)
                 SmtpMail.Host = smtp(1)
 
-                mail = New MailMessage()
                 mail.From = New MailAddress(from)
                 mail.To.Add(till)
 
@@ -170,7 +166,6 @@ Partial Public Class Form5
 
         'Skickar ett sms
 
-        Dim antal As Integer
         Try
 
             If smtp(1) = "" Or smtp(2) = "" Or smtp(5) = "" Or smtp(6) = "" Then
@@ -190,7 +185,6 @@ Partial Public Class Form5
                 SmtpMail.Port = smtp(2)
                 SmtpMail.Host = smtp(1)
 
-                mail = New MailMessage()
                 mail.From = New MailAddress(from)
                 mail.To.Add(till)
 
@@ -214,7 +208,6 @@ Partial Public Class Form5
 
         'Skickar varje spot enskilt och vänta ej på vidare spottar
 
-        Dim antal As Integer
         Try
 
             If smtp(1) = "" Or smtp(2) = "" Or smtp(5) = "" Or smtp(6) = "" Then
@@ -239,7 +232,6 @@ Partial Public Class Form5
                 SmtpMail.Port = smtp(2)
                 SmtpMail.Host = smtp(1)
 
-                mail = New MailMessage()
                 mail.From = New MailAddress(smtp(5))
                 mail.To.Add(smtp(6))
                 mail.Subject = smtp(16)
@@ -285,7 +277,6 @@ Partial Public Class Form5
 
         'Skickar varje spot enskilt och vänta ej på vidare spottar
 
-        Dim antal As Integer
         Try
 
             If smtp(1) = "" Or smtp(2) = "" Or smtp(5) = "" Or smtp(6) = "" Then
@@ -309,7 +300,6 @@ Partial Public Class Form5
                 SmtpMail.Port = smtp(2)
                 SmtpMail.Host = smtp(1)
 
-                mail = New MailMessage()
                 mail.From = New MailAddress(smtp(5))
                 mail.To.Add(smtp(6))
 
@@ -364,10 +354,7 @@ Partial Public Class Form5
         Dim _TabRect As Rectangle = Me.TabControl1.GetTabRect(e.Index)
 
         Dim blackBrush As SolidBrush = New SolidBrush(Color.Black)
-        Dim redBrush As SolidBrush = New SolidBrush(Color.Red)
-        Dim orangeBrush As SolidBrush = New SolidBrush(Color.Yellow)
         Dim blueBrush As SolidBrush = New SolidBrush(Color.Blue)
-        Dim orangeYellowBrush As SolidBrush = New SolidBrush(Color.Orange)
 
         Dim _StringFlags As StringFormat = New StringFormat()
         _StringFlags.Alignment = StringAlignment.Center
@@ -386,10 +373,7 @@ Partial Public Class Form5
         End If
 
         blackBrush.Dispose()
-        redBrush.Dispose()
-        orangeBrush.Dispose()
         blueBrush.Dispose()
-        orangeYellowBrush.Dispose()
         _StringFlags.Dispose()
     End Sub
 

@@ -20,7 +20,6 @@ Partial Public Class Form5
         Dim inStream(100024) As Byte
         Dim i As Integer
         For i = 1 To 2
-            i = 1
             serverStream = clientSocket.GetStream
             ' Read is called only when bytes are waiting, so a silent link does not block the
             ' window.
@@ -32,7 +31,6 @@ Partial Public Class Form5
             ' Encoding.Default is the system ANSI code page, so Swedish letters sent in that code
             ' page decode as letters. Only the bytes that Read returned are decoded.
             returndata = Encoding.Default.GetString(inStream, 0, k)
-            readData = returndata
             ' Each chunk is appended to inn, so text keeps its arrival order across ticks.
             inn = inn & returndata
             i = i + 1
@@ -137,10 +135,7 @@ Err_Handler:
             Label6.Left = Me.Width - (Label6.Width + 15)
             startup = 0
         End If
-        ' Nothing after this runs while Form16 is maximised.
         If Form16.WindowState = FormWindowState.Maximized Then Exit Sub
-        Dim aref As String
-        Dim kpIndex As Integer = TabControl1.SelectedIndex()
 
     End Sub
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
@@ -651,7 +646,6 @@ Err_Handler:
             SmtpMail.Port = smtp(2)
             SmtpMail.Host = smtp(1)
 
-            MySMTP = New MailMessage()
             MySMTP.From = New MailAddress(smtp(5))
             Dim oMailBody As String
             MySMTP.To.Add(smtp(6))

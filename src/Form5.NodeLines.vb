@@ -58,8 +58,6 @@ Partial Public Class Form5
             ' Only one CRLF-terminated line is handled per tick. The remainder stays in inn for
             ' the next tick.
             n = InStr(inn, vbCrLf)
-            inn2 = ""
-            xcall = ""
             If n > 0 Then
                 inn2 = Mid(inn, 1, n - 1)
                 inn = Mid(inn, n + 2)
@@ -102,7 +100,6 @@ Partial Public Class Form5
             End If
             If InStr(inn2, "password:") > 0 Then
                 If def(4) <> "" Then
-                    inn2 = ""
                     inn = ""
                     send(def(4))
                     My.Application.DoEvents()
@@ -480,8 +477,6 @@ saknasfrq:
                 ListBox2.SelectedIndex = -1
                 TabControl1.SelectedTab = chat
                 reddxcluster = "CHAT"
-                Dim chatta As Boolean
-                chatta = False
                 Me.Show()
 
                 If installningardxcluster(8) = "True" Then
@@ -578,9 +573,6 @@ saknasfrq:
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                     End If
             End Select
-
-
-            reddxcluster = ""
 
         Catch
         End Try

@@ -176,7 +176,6 @@ Partial Public Class Form5
             ' A connection that is still open is closed first, so its reader thread ends.
             If clientSocket IsNot Nothing Then clientSocket.Close()
             clientSocket = New System.Net.Sockets.TcpClient
-            clientSocket = New System.Net.Sockets.TcpClient
             ' def(8) set to True selects an IPv6 socket in place of the default client.
             If def(8) = True Then
                 clientSocket = New System.Net.Sockets.TcpClient(System.Net.Sockets.AddressFamily.InterNetworkV6)
@@ -190,9 +189,8 @@ Partial Public Class Form5
             porten = Val(def(6))
             clientSocket.Connect(lost, porten)
             ' Each successful connect starts its own reader thread on the new socket.
-            Dim ts4 As Threading.ThreadStart = New Threading.ThreadStart(AddressOf getMessage)
-            Dim t4 As Threading.Thread = New Threading.Thread(ts4)
-            t4.Start()
+            Dim t As New Threading.Thread(AddressOf getMessage)
+            t.Start()
 
         Catch
             MsgBox("Fel connect")
@@ -217,13 +215,11 @@ Partial Public Class Form5
                 serverStream = sock.GetStream()
 
                 If (sock.Connected) Then
-                    Dim RecSize As Integer = sock.ReceiveBufferSize
                     Dim k As Integer = serverStream.Read(bytesFrom, 0, bytesFrom.Length)
                     ' Encoding.Default is the system ANSI code page. send encodes with the same
                     ' page, so both directions match.
                     dataFromClient = System.Text.Encoding.Default.GetString(bytesFrom, 0, k)
                     inn = inn + dataFromClient
-                    dataFromClient = Nothing
                 End If
 
             Next
@@ -254,14 +250,12 @@ Partial Public Class Form5
             serverStream = clientSocket.GetStream()
 
             If (clientSocket.Connected) Then
-                Dim RecSize As Integer = clientSocket.ReceiveBufferSize
                 Dim k As Integer = serverStream.Read(bytesFrom, 0, bytesFrom.Length)
                 dataFromClient = System.Text.Encoding.Default.GetString(bytesFrom, 0, k)
 
                 inn = inn + dataFromClient
 
                 filterinn()
-                dataFromClient = Nothing
             End If
 
         Next
@@ -412,8 +406,7 @@ L0:
             Else
             End If
         Catch
-            Dim ret As Integer
-            ret = MsgBox("Programmet köres rendan med 2 services")
+            MsgBox("Programmet köres rendan med 2 services")
         End Try
 
     End Sub
@@ -421,15 +414,11 @@ L0:
         Try
             Dim iniFile As IniFile = New IniFile(path1 + "contest475.ini")
 
-            Dim defaultValue1 As String
-
             If My.Computer.FileSystem.FileExists(path1 + "contest475.ini") = True Then
                 Dim i As Integer
                 ' Settings keys "1" to "8" fill def(1) to def(8).
                 For i = 1 To 8
-
-                    iniFile.GetString("Settings", CStr(i), def(i))
-                    def(i) = iniFile.GetString("Settings", CStr(i), defaultValue1)
+                    def(i) = iniFile.GetString("Settings", CStr(i), Nothing)
                 Next
                 ' "nouser" means terminal mode. It returns early and skips the default host setup
                 ' below.
