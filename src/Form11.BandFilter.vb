@@ -33,7 +33,7 @@ Partial Public Class Form11
                 xx = 1
             End If
             m = m + 1
-        Loop Until m > 13
+        Loop Until m > UBound(smprefix)
 
         ' Each range is inclusive at both ends and only counts when its band flag is on. This
         ' first range is switched by band(16); the ranges that follow use band(1) to band(15) in

@@ -56,8 +56,8 @@ bb:
     End Sub
 
     Private Sub TextBox28_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox28.KeyDown
-        ' KeyValue 13 is Enter. Entries are stored in upper case, and duplicates are not checked.
-        If e.KeyValue = 13 And TextBox28.Text <> "" Then
+        ' Entries are stored in upper case, and duplicates are not checked.
+        If e.KeyValue = Keys.Enter And TextBox28.Text <> "" Then
             ListBox4.Items.Add(UCase(TextBox28.Text))
             TextBox28.Text = ""
         End If
@@ -70,8 +70,8 @@ bb:
         Dim i As Integer
         If e.KeyCode = Keys.Delete Then
             i = MsgBox("Ta bort Grid?", vbOKCancel)
-            ' MsgBox returns 1 when OK is chosen. With no row selected there is nothing to remove.
-            If i = 1 AndAlso ListBox4.SelectedIndex >= 0 Then
+            ' With no row selected there is nothing to remove.
+            If i = MsgBoxResult.Ok AndAlso ListBox4.SelectedIndex >= 0 Then
                 ListBox4.Items.RemoveAt(ListBox4.SelectedIndex)
             End If
         End If
@@ -408,7 +408,7 @@ cc:                     nr += 1
         If e.KeyCode = Keys.Delete Then
             nr = ListBox6.SelectedIndex + 1
             i = MsgBox("Ta bort call? " & ListBox6.Text, vbOKCancel)
-            If i = 1 Then
+            If i = MsgBoxResult.Ok Then
                 ' The row is only marked here. The rewrite drops it, and the reload renumbers the
                 ' rows that remain.
                 filtercallband(nr, 1) = "***"
@@ -463,7 +463,7 @@ cc:                     nr += 1
     ''' Pressing Enter saves the entry just as the save button does.
     ''' </summary>
     Private Sub TextBox29_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox29.KeyDown
-        If e.KeyValue = 13 And TextBox29.Text <> "" Then
+        If e.KeyValue = Keys.Enter And TextBox29.Text <> "" Then
             spara()
             TextBox29.Text = ""
         End If

@@ -269,8 +269,8 @@ Partial Public Class Form5
         z = Trim(Mid(skriv, 25, 10))
         ii = Trim(Mid(skriv, 15, 10))
         mylng = MsgBox("Blokera call mode  " & z, MsgBoxStyle.OkCancel)
-        ' 1 is the result MsgBox returns for OK, so Cancel blocks nothing.
-        If mylng = 1 Then
+        ' Cancel blocks nothing.
+        If mylng = MsgBoxResult.Ok Then
             sparablockfilter(z + ";" + ii)
             ' Overwrites the row with dashes to mark it as handled before the block filter is
             ' reloaded.

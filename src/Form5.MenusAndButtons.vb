@@ -368,9 +368,9 @@ Err_Handler:
     Private Sub ListBox4_DoubleClick(sender As Object, e As EventArgs) Handles ListBox4.DoubleClick
 
         Dim stang As Integer
-        ' MsgBox returns 1 for OK and 2 for Cancel, so only OK clears the list.
+        ' Only OK clears the list.
         stang = MsgBox("Töm fönster?", vbOKCancel)
-        If stang = 1 Then ListBox4.Items.Clear()
+        If stang = MsgBoxResult.Ok Then ListBox4.Items.Clear()
 
 
     End Sub
@@ -382,7 +382,7 @@ Err_Handler:
     Private Sub ListBox5_DoubleClick(sender As Object, e As EventArgs) Handles ListBox5.DoubleClick
         Dim stang As Integer
         stang = MsgBox("Töm fönster?", vbOKCancel)
-        If stang = 1 Then ListBox5.Items.Clear()
+        If stang = MsgBoxResult.Ok Then ListBox5.Items.Clear()
     End Sub
 
     Private Sub ListBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox5.SelectedIndexChanged

@@ -18,14 +18,13 @@ Partial Public Class Form5
 
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Try
-            Dim inn2 As String, nr As Integer
+            Dim inn2 As String
             Dim bb, inn4, inn6, xcall, reddxcluster, inn8 As String, n, nn As Integer
             Dim inn5 As String, n2 As Integer
             Dim speare As String
 
 
             inn2 = ""
-            nr = 2
             ' This fires only when wd is exactly 900. Any other value, including one above it,
             ' starts no getMessage thread.
             If wd = 900 Then
@@ -193,7 +192,7 @@ Partial Public Class Form5
                         DataGridView11.Rows(0).Cells(0).Style.ForeColor = Color.Black
                         ' Over the 13 prefixes, a spotted-call match (red) is set after a spotter
                         ' match (yellow). So red wins when both match.
-                        For n2 = 1 To 13
+                        For n2 = 1 To UBound(smprefix)
                             If Mid(bb, 1, 2) = smprefix(n2) Then
                                 DataGridView11.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                             End If
@@ -224,7 +223,7 @@ Partial Public Class Form5
                     If reddxcluster <> "FT48" Then
                         reddxcluster = "VHF2"
                     End If
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             ' The alarm sounds only while Button17 is hidden. This holds for the 6
                             ' m and 2 m tables too, not just the one that sets Button17.
@@ -261,7 +260,7 @@ Partial Public Class Form5
                     If reddxcluster <> "FT48" Then
                         reddxcluster = "VHF2"
                     End If
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
 
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
@@ -298,7 +297,7 @@ Partial Public Class Form5
                     End If
                     DataGridView10.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView10.Rows(0).Cells(0).Style.ForeColor = Color.Black
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
 
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
@@ -332,7 +331,7 @@ Partial Public Class Form5
                     DataGridView12.Rows(0).Cells(0).Value = xcall
                     DataGridView12.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView12.Rows(0).Cells(0).Style.ForeColor = Color.Black
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
 
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(10) = "True" And Button18.Visible = False Then
@@ -355,7 +354,7 @@ Partial Public Class Form5
                 ' changes "1296" to "12962".
                 If Val(inn4) > 1200000 And Val(inn4) < 1300000 Then
                     reddxcluster = "1296"
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             reddxcluster = "12962"
                         End If
@@ -368,7 +367,7 @@ Partial Public Class Form5
                 ' changes "100000" to "100002".
                 If Val(inn4) > 9900000 And Val(inn4) < 11000000 Then
                     reddxcluster = "100000"
-                    For n2 = 1 To 13
+                    For n2 = 1 To UBound(smprefix)
 
                         If Mid(bb, 1, 2) = smprefix(n2) Then
                             reddxcluster = "100002"
@@ -501,75 +500,75 @@ saknasfrq:
 
             End If
 
-            ' Every line, whatever its kind, goes into the main list. Row RowCount - nr gets the
+            ' Every line that gets this far goes into the main list. Row RowCount - 2 gets the
             ' text.
             rotate()
-            DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Value = xcall
+            DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Value = xcall
             ' The colour comes from the last check above that set reddxcluster. For example, a
             ' chat line that also matched talk is coloured as CHAT.
             Select Case reddxcluster
                 Case "DX"
                     If installningardxcluster(22) = True Then
-                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Black
+                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Black
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.LightGreen
                     Else
-                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.White
+                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.White
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                     End If
                 Case "ANN"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSeaGreen
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSeaGreen
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "TALK"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSteelBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "USERIN"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSkyBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSkyBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Green
                 Case "USERUT"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSkyBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSkyBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "CHAT"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LemonChiffon
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LemonChiffon
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "NEWMAIL"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Yellow
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Yellow
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "EGETCALL"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Red
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Red
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "CALFILTER"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.IndianRed
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.IndianRed
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Yellow
                 Case "VHF"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.IndianRed
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.IndianRed
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "VHF2"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "KW10"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Maroon
                 Case "FT48"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightGray
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightGray
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "1296"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Orange
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Orange
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "12962"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Yellow
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Yellow
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "100000"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Green
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Green
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "100002"
-                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Blue
+                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Blue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case Else
                     If installningardxcluster(22) = True Then
-                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Black
+                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Black
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.LightGreen
                     Else
-                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.White
+                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.White
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                     End If
             End Select

@@ -336,7 +336,7 @@ L0:
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         Try
 
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 ' Enter sends even an empty line as a bare CR LF, but only non-empty lines go into
                 ' the history.
                 send(TextBox1.Text)
@@ -396,9 +396,8 @@ L0:
             If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
                 Dim ret As Integer
                 ret = MsgBox("Programmmet körs redan Starta en till application 2", MsgBoxStyle.OkCancel)
-                ' 1 is the OK result, and it moves this second copy to path2 so it reads its own
-                ' settings files.
-                If ret = 1 Then
+                ' OK moves this second copy to path2 so it reads its own settings files.
+                If ret = MsgBoxResult.Ok Then
                     path1 = path2
                 Else
                     End
@@ -452,7 +451,7 @@ L0:
         Try
             ' Every command ends in CR LF. serverStream is first set by the reader thread, so
             ' until then the write throws and the Catch drops the line.
-            Dim data1 As Byte() = System.Text.Encoding.Default.GetBytes(ut & Chr(13) & Chr(10))
+            Dim data1 As Byte() = System.Text.Encoding.Default.GetBytes(ut & vbCrLf)
             serverStream.Write(data1, 0, data1.Length)
             serverStream.Flush()
 
