@@ -28,7 +28,7 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Reads the login script, one command per line, into Logonscript1 and logonscriptnr.
+    ''' Reads the login script, one command per line, into logonscript and logonscriptnr.
     ''' </summary>
     Sub lesloginscript()
         Try
@@ -37,7 +37,7 @@ Partial Public Class Form11
             For Each rad As String In File.ReadAllLines(path1 & "loginscript.txt", System.Text.Encoding.Default)
                 If Trim(rad) <> "" Then
                     logonscriptnr = logonscriptnr + 1
-                    Logonscript1(logonscriptnr) = Trim(rad)
+                    logonscript(logonscriptnr) = Trim(rad)
                 End If
             Next
         Catch

@@ -134,7 +134,7 @@ hell1:
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Save first, refresh Form5, then reload so the form shows clamped values, such as 20 in
         ' place of 5.
-        sparainatallningar()
+        sparainstallningar()
         Form5.uppdaterafont()
 
         lesinstallningar()
@@ -143,7 +143,7 @@ hell1:
     End Sub
 
 
-    Sub sparainatallningar()
+    Sub sparainstallningar()
         Dim k As Integer
         Dim starta As Integer
         Dim IniFile1 As New IniFile(path1 & "installningardxcluster.ini")

@@ -58,7 +58,7 @@ Partial Public Class Form5
                     If Mid(Trim(filtercallband(tr, 1)), 1, h - 1) = Mid(Trim(cal), 1, h - 1) _
                         And filtercallband(tr, band) = True Then
                         ' The new spot is written to row 0 only after rotate9 has run.
-                        f1 = 1
+                        callfiltertraff = 1
                         rotate9()
 
                         ' The colors repeat every 20 filters, so filter 21 gets the same color as
@@ -117,7 +117,7 @@ Partial Public Class Form5
                     End If
                 Else
                     If Trim(filtercallband(tr, 1)) = Trim(cal) And filtercallband(tr, band) = True Then
-                        f1 = 1
+                        callfiltertraff = 1
                         rotate9()
 
                         DataGridView9.Rows(0).Cells(0).Style.BackColor = ferg(tr Mod 20)
@@ -195,14 +195,14 @@ Partial Public Class Form5
                 h = InStr(Trim(Globala.gridfilter(tr)), "*")
                 If h > 1 Then
                     If Mid(Trim(Globala.gridfilter(tr)), 1, h - 1) = Mid(Trim(grid), 1, h - 1) Then
-                        f2 = 1
+                        gridfiltertraff = 1
                         rotate13()
                         DataGridView13.Rows(0).Cells(0).Value = txt
                         Exit For
                     End If
                 Else
                     If Trim(Globala.gridfilter(tr)) = Trim(grid) Then
-                        f2 = 1
+                        gridfiltertraff = 1
                         rotate13()
                         DataGridView13.Rows(0).Cells(0).Value = txt
                         Exit For

@@ -47,7 +47,7 @@ Partial Public Class Form5
                     mincall = kk - maxcall
                     If mincall < 0 Then mincall = 0
                     If Mid(Trim(filtercall(i)), 2) = Mid(Trim(cal), mincall + 1) Then
-                        f1 = 1
+                        callfiltertraff = 1
                         rotate9()
 
                         ' Sets a palette colour per list entry. The mode colours below replace it
@@ -88,7 +88,7 @@ Partial Public Class Form5
                     ' Only the l-1 characters before the star are compared. Anything after the
                     ' star is ignored.
                     If Mid(Trim(filtercall(i)), 1, l - 1) = Mid(Trim(cal), 1, l - 1) Then
-                        f1 = 1
+                        callfiltertraff = 1
                         rotate9()
 
                         DataGridView9.Rows(0).Cells(0).Style.BackColor = ferg(i Mod 20)
@@ -123,7 +123,7 @@ Partial Public Class Form5
                 End If
             Else
                 If Trim(filtercall(i)) = Trim(CStr(cal)) Then
-                    f1 = 1
+                    callfiltertraff = 1
                     rotate9()
 
 

@@ -387,7 +387,7 @@ Partial Public Class Form5
         ' missing entry or a failed start is not caught here.
         Call Process.Start(lankar(16))
     End Sub
-    Public Sub updateramanetometer()
+    Public Sub updateramagnetometer()
 
     End Sub
 

@@ -387,17 +387,17 @@ saknasfrq:
 
                 Call Form11.kollafilter(inn4, xcall, speare, bb)
                 If filtercallnr > 0 Then
-                    ' f1 is cleared before the check and read after it. A 1 left over from an
-                    ' earlier line therefore cannot mark this one.
-                    f1 = 0
+                    ' callfiltertraff is cleared before the check and read after it. A 1 left over
+                    ' from an earlier line therefore cannot mark this one.
+                    callfiltertraff = 0
                     kollafiltercall(Trim(speare), xcall, inn4)
-                    If f1 = 1 Then
+                    If callfiltertraff = 1 Then
                         reddxcluster = "CALFILTER"
                     End If
                 End If
-                f1 = 0
+                callfiltertraff = 0
                 kollafiltercallband(Trim(speare), xcall, inn4)
-                If f1 = 1 Then
+                If callfiltertraff = 1 Then
                     reddxcluster = "CALFILTER"
                 End If
                 kollafiltergrid(inn8, xcall)

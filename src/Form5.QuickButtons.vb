@@ -95,11 +95,11 @@ Partial Public Class Form5
         wd = wd + 1
     End Sub
 
-    ' kollafiltergrid sets f2 on a grid filter hit.
+    ' kollafiltergrid sets gridfiltertraff on a grid filter hit.
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
-        If f2 = 1 Then
+        If gridfiltertraff = 1 Then
             Button20.Visible = True
-            f2 = 0
+            gridfiltertraff = 0
         End If
     End Sub
 

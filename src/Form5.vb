@@ -284,8 +284,8 @@ L0:
 
             Dim x As Integer
             For x = 1 To logonscriptnr
-                If Logonscript1(x) <> "" Then
-                    send(Logonscript1(x))
+                If logonscript(x) <> "" Then
+                    send(logonscript(x))
                 End If
             Next
 
@@ -320,14 +320,14 @@ L0:
             Case Keys.Up
                 ' sendtxt(1) holds the newest sent line. Up walks to older entries and Down walks
                 ' back toward 0.
-                If sendttxnr < 10 Then
-                    sendttxnr = sendttxnr + 1
-                    TextBox1.Text = sendtxt(sendttxnr)
+                If sendtxtnr < 10 Then
+                    sendtxtnr = sendtxtnr + 1
+                    TextBox1.Text = sendtxt(sendtxtnr)
                 End If
             Case Keys.Down
-                If sendttxnr > 0 Then
-                    sendttxnr = sendttxnr - 1
-                    TextBox1.Text = sendtxt(sendttxnr)
+                If sendtxtnr > 0 Then
+                    sendtxtnr = sendtxtnr - 1
+                    TextBox1.Text = sendtxt(sendtxtnr)
                 End If
             Case Else
         End Select
@@ -353,7 +353,7 @@ L0:
                     sendtxt(1) = TextBox1.Text
                     TextBox1.Text = ""
                     ' Resetting to 0 makes the next Up show the line just sent.
-                    sendttxnr = 0
+                    sendtxtnr = 0
                 End If
             End If
         Catch

@@ -28,17 +28,17 @@ Module Globala
     Public nrft8frq As Integer
     Public loginstat(10000, 3) As String
     Public loginstatnr As Integer
-    Public Logonscript1(100) As String
+    Public logonscript(100) As String
     Public logonscriptnr As Integer
     Public sendtxt(11) As String
-    Public sendttxnr As Integer
+    Public sendtxtnr As Integer
     Public CC11(20) As String
 
     ' inn collects the text from the node, wd counts silent seconds (watchdog).
     Public inn As String
     Public wd As Integer
-    Public f1 As Integer
-    Public f2 As Integer
+    Public callfiltertraff As Integer
+    Public gridfiltertraff As Integer
     Public terminalmode As Integer
     Public chatgroup As String
     Public kpv As String

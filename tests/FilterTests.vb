@@ -170,7 +170,7 @@ Public Class FilterTests
                    Rad(Dxrad("SM5AAA", "144300.0", "SM7XYZ", "tropo", "JO65"))
                    Assert.Contains("SM7XYZ", CStr(F5.DataGridView13.Rows(0).Cells(0).Value))
                    Assert.True(Vanta(Function() F5.Button20.Visible, 3000))
-                   Assert.Equal(0, f2)
+                   Assert.Equal(0, gridfiltertraff)
                    F5.TabControl1.SelectedIndex = 15
                    Assert.False(F5.Button20.Visible)
                    SvaraDialog()
