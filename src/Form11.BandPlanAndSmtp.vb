@@ -74,7 +74,8 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Same parsing as lesbandplan but with no Try, so a malformed line raises to the caller.
+    ''' Same parsing as lesbandplan but with no Try. It is given the band plan's text, not a file
+    ''' name, so File.Exists is False and only the message is shown.
     ''' </summary>
     Public Sub lesbandplan2()
         Dim rad As String
@@ -411,8 +412,8 @@ Partial Public Class Form11
     ''' </summary>
     Private Sub Button21_Click(sender As Object, e As EventArgs) Handles Button21.Click
         Try
-            Dim tom As Integer = 0
-            Dim totm As Integer = 0
+            Dim antal As Integer = 0
+            Dim maxantal As Integer = 0
             Dim n As Integer = 0
             ' Holds at most 10000 entries. More than that raises and shows the error message.
             Dim temp(10000, 3) As Object
@@ -420,19 +421,19 @@ Partial Public Class Form11
                 temp(n, 1) = loginstat(n, 1)
                 temp(n, 2) = loginstat(n, 2)
                 temp(n, 3) = loginstat(n, 3)
-                If loginstat(n, 2) > totm Then
-                    totm = loginstat(n, 2)
+                If loginstat(n, 2) > maxantal Then
+                    maxantal = loginstat(n, 2)
                 End If
                 ' The original rows are cleared before the rebuild below refills them from temp.
                 loginstat(n, 1) = ""
                 loginstat(n, 2) = 0
             Next
-            tom = loginstatnr
+            antal = loginstatnr
             loginstatnr = 0
             ' The loop stops at 1, so entries with a count of 0 or less are dropped from the
             ' sorted list. The work grows as highest count times entry count.
-            For n = totm To 1 Step -1
-                For n1 = 1 To tom
+            For n = maxantal To 1 Step -1
+                For n1 = 1 To antal
                     If n = temp(n1, 2) Then
                         loginstatnr = loginstatnr + 1
                         loginstat(loginstatnr, 1) = temp(n1, 1)

@@ -7,57 +7,57 @@ Public Class Form19
     ''' so a first click usually finds no marker.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim hmm As String
-        Dim urls, lo As String
+        Dim kptext As String
+        Dim url, sida As String
 
-        Dim lz, sza As Integer
-        urls = "http://www.aurora-service.eu/aurora-forecast/"
-        WebBrowser1.Navigate(New Uri(urls))
+        Dim slut, pos As Integer
+        url = "http://www.aurora-service.eu/aurora-forecast/"
+        WebBrowser1.Navigate(New Uri(url))
         WebBrowser1.ScriptErrorsSuppressed = True
-        lo = WebBrowser1.DocumentText
-        sza = InStr(lo, "the aurora is predicted to be:")
-        ListBox1.Items.Add(Len(lo) & " !!   " & sza)
-        If sza > 0 Then
+        sida = WebBrowser1.DocumentText
+        pos = InStr(sida, "the aurora is predicted to be:")
+        ListBox1.Items.Add(Len(sida) & " !!   " & pos)
+        If pos > 0 Then
             ' Takes 25 characters starting 70 past the start of the marker.
-            hmm = Mid(lo, sza + 70, 25)
+            kptext = Mid(sida, pos + 70, 25)
 
-            ListBox1.Items.Add("B1 " & hmm)
-            sza = InStr(hmm, "kp")
-            lz = InStr(hmm, "<")
-            If lz > 0 Then
-                ' Example: "kp" at 1 and "<" at 12 gives Mid(hmm, 5, 6), characters 5 to 10.
-                hmm = Trim(Mid(hmm, 5, lz - sza - 5))
+            ListBox1.Items.Add("B1 " & kptext)
+            pos = InStr(kptext, "kp")
+            slut = InStr(kptext, "<")
+            If slut > 0 Then
+                ' Example: "kp" at 1 and "<" at 12 gives Mid(kptext, 5, 6), characters 5 to 10.
+                kptext = Trim(Mid(kptext, 5, slut - pos - 5))
                 ' Val reads the leading number and gives 0 when there is none.
-                kpv = Val(hmm)
-                ListBox1.Items.Add(hmm)
+                kpv = Val(kptext)
+                ListBox1.Items.Add(kptext)
             End If
         End If
     End Sub
     Sub kp()
 
 
-        Dim hmm As String
-        Dim urls, lo As String
+        Dim kptext As String
+        Dim url, sida As String
 
-        Dim lz, sza As Integer
+        Dim slut, pos As Integer
         ' Any failure is ignored and leaves kpv unchanged.
         Try
-            urls = "http://www.aurora-service.eu/aurora-forecast/"
-            WebBrowser1.Navigate(New Uri(urls))
+            url = "http://www.aurora-service.eu/aurora-forecast/"
+            WebBrowser1.Navigate(New Uri(url))
             WebBrowser1.ScriptErrorsSuppressed = True
-            lo = WebBrowser1.DocumentText
-            sza = InStr(lo, "the aurora is predicted to be:")
-            ListBox1.Items.Add(Len(lo) & " !!   " & sza)
-            If sza > 0 Then
+            sida = WebBrowser1.DocumentText
+            pos = InStr(sida, "the aurora is predicted to be:")
+            ListBox1.Items.Add(Len(sida) & " !!   " & pos)
+            If pos > 0 Then
 
-                hmm = Mid(lo, sza + 70, 25)
+                kptext = Mid(sida, pos + 70, 25)
 
-                ListBox1.Items.Add("B1 " & hmm)
-                sza = InStr(hmm, "kpnow")
-                lz = InStr(hmm, "<")
-                If lz > 0 Then
+                ListBox1.Items.Add("B1 " & kptext)
+                pos = InStr(kptext, "kpnow")
+                slut = InStr(kptext, "<")
+                If slut > 0 Then
                     ' Unlike Button1, this stores the trimmed text without Val.
-                    kpv = Trim(Mid(hmm, 5, lz - sza - 5))
+                    kpv = Trim(Mid(kptext, 5, slut - pos - 5))
                 End If
             End If
         Catch

@@ -15,27 +15,27 @@ Partial Public Class Form5
     ''' CC11(2)="", CC11(3)="B". A trailing "^" yields a final empty entry, and input of five
     ''' characters or fewer yields only CC11(1)="".
     ''' </summary>
-    Public Sub CC11_filter(ByVal i)
+    Public Sub CC11_filter(ByVal rad)
         Dim b, c As Integer
 
-        i = Mid(i, 6)
+        rad = Mid(rad, 6)
         Do
             ' Each pass consumes one field up to the next "^"; the last field, with no "^" after
             ' it, ends the loop.
-            c = InStr(i, "^")
+            c = InStr(rad, "^")
             If c > 0 Then
                 If c = 1 Then
-                    i = Mid(i, c + 1)
+                    rad = Mid(rad, c + 1)
                     b = b + 1
                     CC11(b) = ""
                 Else
                     b = b + 1
-                    CC11(b) = Mid(i, 1, c - 1)
-                    i = Mid(i, c + 1)
+                    CC11(b) = Mid(rad, 1, c - 1)
+                    rad = Mid(rad, c + 1)
                 End If
             Else
                 b = b + 1
-                CC11(b) = i
+                CC11(b) = rad
                 Exit Do
 
             End If
@@ -196,13 +196,13 @@ Partial Public Class Form5
             If System.IO.File.Exists(path1 & "lankar.ini") Then
                 Exit Sub
             End If
-            Dim i As IniFile
+            Dim ini As IniFile
             Dim num As Integer
-            i = New IniFile(path1 & "lankar.ini")
+            ini = New IniFile(path1 & "lankar.ini")
             num = 1
             Do Until num > 50
 
-                Call i.WriteString("Lankar", num, lankar(num))
+                Call ini.WriteString("Lankar", num, lankar(num))
                 num = num + 1
             Loop
 
@@ -215,14 +215,14 @@ Partial Public Class Form5
     ''' Errors are ignored.
     ''' </summary>
     Public Sub lesfillankar()
-        Dim i As IniFile, ii As Integer
+        Dim ini As IniFile, num As Integer
         Try
-            i = New IniFile(path1 & "lankar.ini")
+            ini = New IniFile(path1 & "lankar.ini")
             If My.Computer.FileSystem.FileExists(path1 & "lankar.ini") Then
-                ii = 1
-                Do Until ii > 50
-                    lankar(ii) = i.GetString("Lankar", ii, 0)
-                    ii = ii + 1
+                num = 1
+                Do Until num > 50
+                    lankar(num) = ini.GetString("Lankar", num, 0)
+                    num = num + 1
                 Loop
             End If
 
@@ -258,20 +258,20 @@ Partial Public Class Form5
     End Sub
 
     Private Sub DataGridView11_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView9.DoubleClick
-        Dim ii, skriv, z As String, rad As Integer, mylng As Integer
+        Dim frekvens, skriv, dxcall As String, rad As Integer, svar As Integer
         If DataGridView9.CurrentRow Is Nothing Then Exit Sub
         rad = DataGridView9.CurrentRow.Index
         ' A blank first cell ends the handler before anything is blocked.
         skriv = Trim(DataGridView9.Rows(rad).Cells(0).Value)
         If skriv = Nothing Then Exit Sub
-        ' Fixed columns: characters 25 to 34 are the call and 15 to 24 the second field, stored as
-        ' "call;field".
-        z = Trim(Mid(skriv, 25, 10))
-        ii = Trim(Mid(skriv, 15, 10))
-        mylng = MsgBox("Blokera call mode  " & z, MsgBoxStyle.OkCancel)
+        ' Fixed columns: characters 25 to 34 are the call and 15 to 24 the frequency, stored as
+        ' "call;frequency".
+        dxcall = Trim(Mid(skriv, 25, 10))
+        frekvens = Trim(Mid(skriv, 15, 10))
+        svar = MsgBox("Blokera call mode  " & dxcall, MsgBoxStyle.OkCancel)
         ' Cancel blocks nothing.
-        If mylng = MsgBoxResult.Ok Then
-            sparablockfilter(z + ";" + ii)
+        If svar = MsgBoxResult.Ok Then
+            sparablockfilter(dxcall + ";" + frekvens)
             ' Overwrites the row with dashes to mark it as handled before the block filter is
             ' reloaded.
             DataGridView9.Rows(rad).Cells(0).Value = "---------------------------------------------------------------------"

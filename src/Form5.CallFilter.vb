@@ -9,16 +9,16 @@ Partial Public Class Form5
     Sub kollafiltercall(ByVal cal, ByVal txt, ByVal frq)
         ' Any runtime error jumps to the end, so the list trimming below is skipped too.
         On Error GoTo L9
-        Dim i, u, t, ccc, l, kk, mincall, maxcall As Integer
-        Dim imo As String = ""
+        Dim i, u, t, ccc, stjarnpos, calllangd, mincall, suffixlangd As Integer
+        Dim emissionstyp As String = ""
         u = bandplannr
         t = 1
         While t <= u
             ' Both segment bounds are exclusive. A frequency exactly on an edge matches no
-            ' segment, so imo stays empty and no block check runs.
+            ' segment, so emissionstyp stays empty and no block check runs.
             If Val(bandplan(t, 2)) < Val(frq) And Val(bandplan(t, 3)) > Val(frq) Then
                 mincall = callblockednr
-                imo = bandplan(t, 4)
+                emissionstyp = bandplan(t, 4)
                 i = 1
                 While i <= mincall
                     If Val(bandplan(t, 2)) < Val(callblocked(i, 2)) And Val(bandplan(t, 3)) > Val(callblocked(i, 2)) Then
@@ -39,12 +39,12 @@ Partial Public Class Form5
 
             ' The star's position picks the pattern type: 1 means suffix, above 1 means prefix,
             ' and 0 means the whole call must match exactly.
-            l = InStr(Trim(filtercall(i)), "*")
-            If l > 0 Then
-                If l = 1 Then
-                    kk = Len(cal)
-                    maxcall = Len(Trim(filtercall(i))) - 1
-                    mincall = kk - maxcall
+            stjarnpos = InStr(Trim(filtercall(i)), "*")
+            If stjarnpos > 0 Then
+                If stjarnpos = 1 Then
+                    calllangd = Len(cal)
+                    suffixlangd = Len(Trim(filtercall(i))) - 1
+                    mincall = calllangd - suffixlangd
                     If mincall < 0 Then mincall = 0
                     If Mid(Trim(filtercall(i)), 2) = Mid(Trim(cal), mincall + 1) Then
                         callfiltertraff = 1
@@ -53,7 +53,7 @@ Partial Public Class Form5
                         ' Sets a palette colour per list entry. The mode colours below replace it
                         ' for CW, PHONE and DIGITAL segments.
                         DataGridView9.Rows(0).Cells(0).Style.BackColor = ferg(i Mod 20)
-                        Select Case imo
+                        Select Case emissionstyp
                             Case "CW"
                                 DataGridView9.Rows(0).Cells(0).Style.BackColor = Color.Red
                             Case "PHONE"
@@ -85,14 +85,14 @@ Partial Public Class Form5
 
 
                 Else
-                    ' Only the l-1 characters before the star are compared. Anything after the
-                    ' star is ignored.
-                    If Mid(Trim(filtercall(i)), 1, l - 1) = Mid(Trim(cal), 1, l - 1) Then
+                    ' Only the stjarnpos-1 characters before the star are compared. Anything after
+                    ' the star is ignored.
+                    If Mid(Trim(filtercall(i)), 1, stjarnpos - 1) = Mid(Trim(cal), 1, stjarnpos - 1) Then
                         callfiltertraff = 1
                         rotate9()
 
                         DataGridView9.Rows(0).Cells(0).Style.BackColor = ferg(i Mod 20)
-                        Select Case imo
+                        Select Case emissionstyp
                             Case "CW"
                                 DataGridView9.Rows(0).Cells(0).Style.BackColor = Color.Red
                             Case "PHONE"
@@ -130,7 +130,7 @@ Partial Public Class Form5
                     DataGridView9.Rows(0).Cells(0).Style.BackColor = ferg(i Mod 20)
                     DataGridView9.Rows(0).Cells(0).Value = txt
 
-                    Select Case imo
+                    Select Case emissionstyp
                         Case "CW"
                             DataGridView9.Rows(0).Cells(0).Style.BackColor = Color.Red
                         Case "PHONE"

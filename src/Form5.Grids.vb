@@ -8,10 +8,10 @@ Partial Public Class Form5
     ''' </summary>
     Sub formupdate()
         Try
-            Dim xA As Integer
+            Dim terminalrader As Integer
             Dim tot As Integer
             ' Fixed row count for every grid except the terminal, whose row count comes from the
-            ' settings.
+            ' settings. DataGridView8 and DataGridView9 get the terminal's count on top.
             tot = 50
 
             DataGridView1.EnableHeadersVisualStyles = False
@@ -30,10 +30,10 @@ Partial Public Class Form5
             Else
                 DataGridView1.CellBorderStyle = DataGridViewCellBorderStyle.None
             End If
-            xA = Val(installningardxcluster(2))
-            ' Adds xA empty rows at once. The terminal is a fixed-size ring of rows that rotate
-            ' scrolls, not a growing list.
-            DataGridView1.Rows.Add(xA)
+            terminalrader = Val(installningardxcluster(2))
+            ' Adds terminalrader empty rows at once. The terminal is a fixed-size ring of rows that
+            ' rotate scrolls, not a growing list.
+            DataGridView1.Rows.Add(terminalrader)
             ' Starts the view at the bottom row, because rotate moves lines upward and leaves the
             ' bottom row free for the newest text.
             DataGridView1.FirstDisplayedScrollingRowIndex = DataGridView1.Rows.Count - 1
@@ -154,7 +154,7 @@ Partial Public Class Form5
             Else
                 DataGridView8.CellBorderStyle = DataGridViewCellBorderStyle.None
             End If
-            DataGridView8.Rows.Add(xA)
+            DataGridView8.Rows.Add(terminalrader)
             DataGridView9.Columns.Add(Text, "Callfilter")
             DataGridView9.Columns(0).Width = 900
             DataGridView9.Rows.Add(tot)
@@ -166,7 +166,7 @@ Partial Public Class Form5
             Else
                 DataGridView9.CellBorderStyle = DataGridViewCellBorderStyle.None
             End If
-            DataGridView9.Rows.Add(xA)
+            DataGridView9.Rows.Add(terminalrader)
 
             DataGridView11.Columns.Add(Text, "Digital Spot")
             DataGridView11.Columns(0).Width = 900
@@ -602,7 +602,7 @@ Partial Public Class Form5
         End If
         ' Lets pending window messages run before the socket is closed.
         Application.DoEvents()
-        ' There is no Try here, so if send or Close throws, the End below is not reached. End
+        ' There is no Try here, so if Close throws, the End below is not reached. End
         ' stops the process at once, without running further form closing events.
         clientSocket.Close()
 

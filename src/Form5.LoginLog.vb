@@ -108,15 +108,15 @@ nastarad:
     Sub sparalogin(cal)
         Try
             Dim datum As DateTime
-            Dim sr1 As StreamWriter
+            Dim sw1 As StreamWriter
             Dim filnamn As String
             datum = Date.Now.Date
             ' One file per day, named from the date as year-month-day whatever the culture.
             ' Appending adds every login of that day to the same file.
             filnamn = path1 & "loginlogg\logdat\" & datum.ToString("yyyy-MM-dd") & ".txt"
-            sr1 = New StreamWriter(filnamn, True)
-            sr1.WriteLine(cal & "," & Date.Now)
-            sr1.Close()
+            sw1 = New StreamWriter(filnamn, True)
+            sw1.WriteLine(cal & "," & Date.Now)
+            sw1.Close()
         Catch
             ' If the folder is missing, only the folder is created. The line for this call is
             ' lost, but later calls can write.
@@ -128,12 +128,12 @@ nastarad:
 
     Sub sparalognode(cal)
         Try
-            Dim sr1 As StreamWriter
+            Dim sw1 As StreamWriter
             Dim filnamn As String
             filnamn = path1 & "loginlogg\lognode\nodelog.txt"
-            sr1 = New StreamWriter(filnamn, True)
-            sr1.WriteLine(cal & "," & Date.Now)
-            sr1.Close()
+            sw1 = New StreamWriter(filnamn, True)
+            sw1.WriteLine(cal & "," & Date.Now)
+            sw1.Close()
         Catch
             If Not Directory.Exists(path1 & "loginlogg\lognode\") Then
                 Directory.CreateDirectory(path1 & "loginlogg\lognode\")
@@ -142,12 +142,12 @@ nastarad:
     End Sub
     Sub sparalogegennod(cal)
         Try
-            Dim sr1 As StreamWriter
+            Dim sw1 As StreamWriter
             Dim filnamn As String
             filnamn = path1 & "loginlogg\log_spot_egennod.txt"
-            sr1 = New StreamWriter(filnamn, True)
-            sr1.WriteLine(cal & "," & Date.Now)
-            sr1.Close()
+            sw1 = New StreamWriter(filnamn, True)
+            sw1.WriteLine(cal & "," & Date.Now)
+            sw1.Close()
         Catch
         End Try
     End Sub

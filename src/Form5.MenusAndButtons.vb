@@ -89,9 +89,9 @@ Err_Handler:
 
     End Sub
     Private Sub Button18_Click_1(sender As Object, e As EventArgs)
-        Dim chaturl As String
-        chaturl = "http://www.dxmaps.com/spots/map.php?Frec=144&Map=EU"
-        Form15.WebBrowser1.Navigate(New Uri(chaturl))
+        Dim url As String
+        url = "http://www.dxmaps.com/spots/map.php?Frec=144&Map=EU"
+        Form15.WebBrowser1.Navigate(New Uri(url))
         Form15.WebBrowser1.ScriptErrorsSuppressed = True
 
         Form15.WindowState = FormWindowState.Maximized
@@ -103,15 +103,15 @@ Err_Handler:
 
     End Sub
     Private Sub Button19_Click_1(sender As Object, e As EventArgs)
-        Dim chaturl As String
-        chaturl = "http://www.livecq.eu/"
-        System.Diagnostics.Process.Start(chaturl)
+        Dim url As String
+        url = "http://www.livecq.eu/"
+        System.Diagnostics.Process.Start(url)
 
     End Sub
     Private Sub Button20_Click(sender As Object, e As EventArgs)
-        Dim chaturl As String
-        chaturl = "http://www.mmmonvhf.de/bcn_map.php"
-        Form17.WebBrowser1.Navigate(New Uri(chaturl))
+        Dim url As String
+        url = "http://www.mmmonvhf.de/bcn_map.php"
+        Form17.WebBrowser1.Navigate(New Uri(url))
         Form17.WebBrowser1.ScriptErrorsSuppressed = True
 
         Form17.WindowState = FormWindowState.Maximized
@@ -145,12 +145,12 @@ Err_Handler:
         ' Form19.kp is called first so that kpv holds the value to colour. Val gives 0 for text
         ' that is not numeric.
         Form19.kp()
-        Dim nr As Object
-        nr = Val(kpv)
+        Dim kp As Object
+        kp = Val(kpv)
         ' Select Case takes the first matching case, so the boundaries go to the lower band. For
         ' example, 3 is green, 3.5 and 4 are yellow, 5 is orange and 5.5 is red. Values below 1,
         ' including 0 from unreadable text, match nothing and keep the previous colour.
-        Select Case nr
+        Select Case kp
             Case 1 To 3
                 Label4.ForeColor = Color.Green
             Case 3 To 4
@@ -252,9 +252,9 @@ Err_Handler:
 
     End Sub
     Private Sub Button24_Click_1(sender As Object, e As EventArgs)
-        Dim chaturl As String
-        chaturl = "https://contest.ssa.se/"
-        Form20.WebBrowser1.Navigate(New Uri(chaturl))
+        Dim url As String
+        url = "https://contest.ssa.se/"
+        Form20.WebBrowser1.Navigate(New Uri(url))
         Form20.WebBrowser1.ScriptErrorsSuppressed = True
 
         Form20.WindowState = FormWindowState.Maximized
@@ -269,9 +269,9 @@ Err_Handler:
 
     End Sub
     Private Sub Button25_Click(sender As Object, e As EventArgs)
-        Dim chaturl As String
-        chaturl = "http://www.on4kst.org/chat/login.php?band=2"
-        Form21.WebBrowser1.Navigate(New Uri(chaturl))
+        Dim url As String
+        url = "http://www.on4kst.org/chat/login.php?band=2"
+        Form21.WebBrowser1.Navigate(New Uri(url))
         Form21.WebBrowser1.ScriptErrorsSuppressed = True
 
         Form21.WindowState = FormWindowState.Maximized
@@ -489,9 +489,9 @@ Err_Handler:
     Private Sub BandplanVHSHFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BandplanVHSHFToolStripMenuItem.Click
         ' FileMode.Create overwrites any existing file at lankar(2). The embedded resource is
         ' written out again on every click, replacing any copy that was edited.
-        Dim katalog1 As Byte() = My.Resources.VUSHF
+        Dim pdf As Byte() = My.Resources.VUSHF
         Using fs1 As FileStream = New FileStream(lankar(2), FileMode.Create)
-            fs1.Write(katalog1, 0, katalog1.Length)
+            fs1.Write(pdf, 0, pdf.Length)
         End Using
 
         ' The file is opened with whatever program Windows associates with its type.
@@ -499,11 +499,11 @@ Err_Handler:
     End Sub
 
     Private Sub BandplanHFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BandplanHFToolStripMenuItem.Click
-        Dim katalog1 As Byte() = My.Resources.IARU_reg_1_HF_Bandplan
+        Dim pdf As Byte() = My.Resources.IARU_reg_1_HF_Bandplan
         ' Same as the VHF/UHF plan: the resource overwrites lankar(1) on every click before the
         ' file is opened.
         Using fs1 As FileStream = New FileStream(lankar(1), FileMode.Create)
-            fs1.Write(katalog1, 0, katalog1.Length)
+            fs1.Write(pdf, 0, pdf.Length)
         End Using
 
         Process.Start(lankar(1))
@@ -631,7 +631,7 @@ Err_Handler:
             ' not short-circuit, so all four are evaluated.
             If smtp(1) = "" Or smtp(2) = "" Or smtp(5) = "" Or smtp(6) = "" Then Exit Sub
             Dim SmtpMail As New SmtpClient
-            Dim MySMTP As New MailMessage
+            Dim mail As New MailMessage
             Dim eMailAdress As String = smtp(3)
             Dim eMailPassword As String = smtp(4)
 
@@ -646,16 +646,16 @@ Err_Handler:
             SmtpMail.Port = smtp(2)
             SmtpMail.Host = smtp(1)
 
-            MySMTP.From = New MailAddress(smtp(5))
+            mail.From = New MailAddress(smtp(5))
             Dim oMailBody As String
-            MySMTP.To.Add(smtp(6))
-            MySMTP.Subject = smtp(16)
+            mail.To.Add(smtp(6))
+            mail.Subject = smtp(16)
 
 
             ' smtp(17) is converted to Boolean. "True" selects the HTML body and "False" the plain
             ' one. Any other text throws and no mail is sent.
             If smtp(17) = True Then
-                MySMTP.IsBodyHtml = True
+                mail.IsBodyHtml = True
 
                 oMailBody = ""
                 oMailBody = oMailBody & "<html><body><p></p>"
@@ -682,11 +682,11 @@ Err_Handler:
 
             End If
 
-            MySMTP.Body = oMailBody
+            mail.Body = oMailBody
 
             ' Send blocks until the server answers. Any failure is swallowed by the empty Catch,
             ' so the notification is simply dropped.
-            SmtpMail.Send(MySMTP)
+            SmtpMail.Send(mail)
 
         Catch
         End Try

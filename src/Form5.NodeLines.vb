@@ -18,13 +18,14 @@ Partial Public Class Form5
 
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Try
-            Dim inn2 As String
-            Dim bb, inn4, inn6, xcall, reddxcluster, inn8 As String, n, nn As Integer
-            Dim inn5 As String, n2 As Integer
-            Dim speare As String
+            Dim rad As String, nr As Integer
+            Dim tippsare, frq, meddelande, txt, reddxcluster, inn8 As String, n, nn As Integer
+            Dim tid As String, n2 As Integer
+            Dim dx As String
 
 
-            inn2 = ""
+            rad = ""
+            nr = 2
             ' This fires only when wd is exactly 900. Any other value, including one above it,
             ' starts no getMessage thread.
             If wd = 900 Then
@@ -32,8 +33,8 @@ Partial Public Class Form5
                 t.Start()
             End If
 
-            ' wd is cleared only further down, once inn holds data. So a reconnect happens only
-            ' when nothing has arrived while wd climbed past 1800.
+            ' Apart from the reconnect itself, wd is cleared only further down, once inn holds data.
+            ' So a reconnect happens only when nothing has arrived while wd climbed past 1800.
             If wd > 1800 Then 'TIMEOUT
                 serverStream.Close()
                 clientSocket.Close()
@@ -58,25 +59,25 @@ Partial Public Class Form5
             ' the next tick.
             n = InStr(inn, vbCrLf)
             If n > 0 Then
-                inn2 = Mid(inn, 1, n - 1)
+                rad = Mid(inn, 1, n - 1)
                 inn = Mid(inn, n + 2)
             Else
                 ' Login and password prompts arrive without CRLF. The whole buffer is taken as the
                 ' line only when one of these prompts is in it.
                 If InStr(inn, "login:") > 0 Or InStr(inn, "password:") > 0 Then
                     If inn <> "" Then
-                        inn2 = inn
+                        rad = inn
                     End If
                 End If
             End If
-            If inn2 = "" Then
+            If rad = "" Then
                 Exit Sub
             End If
-            xcall = inn2
+            txt = rad
 
-            If InStr(inn2, "login:") > 0 Then
+            If InStr(rad, "login:") > 0 Then
                 If def(7) <> "" Then
-                    inn2 = ""
+                    rad = ""
                     inn = ""
                     send(def(7))
 
@@ -97,7 +98,7 @@ Partial Public Class Form5
                     End If
                 End If
             End If
-            If InStr(inn2, "password:") > 0 Then
+            If InStr(rad, "password:") > 0 Then
                 If def(4) <> "" Then
                     inn = ""
                     send(def(4))
@@ -119,14 +120,14 @@ Partial Public Class Form5
             ' Chat control lines look like "<group> de CALL: RCxx text". kom is up to five
             ' characters starting two after the first colon, trimmed. For example, ": RC41 x"
             ' gives "RC41".
-            If InStr(xcall, chatgroup & " de ") > 0 Then
+            If InStr(txt, chatgroup & " de ") > 0 Then
                 Dim p1 As Integer
-                p1 = InStr(xcall, ":")
+                p1 = InStr(txt, ":")
                 Dim p11 As Integer
-                p11 = InStr(xcall, chatgroup & " de ") + Len(chatgroup) + 1
-                Dim kom = Trim(Mid(xcall, p1 + 2, 5))
+                p11 = InStr(txt, chatgroup & " de ") + Len(chatgroup) + 1
+                Dim kom = Trim(Mid(txt, p1 + 2, 5))
                 ' call1 is the text between "de " and the first colon.
-                Dim call1 = Trim(Mid(xcall, p11 + 3, p1 - p11 - 3))
+                Dim call1 = Trim(Mid(txt, p11 + 3, p1 - p11 - 3))
 
                 ' The RC codes below end the tick. They never reach the chat list or the main
                 ' list. RC40 is answered with RC41, and RC44 with RC45 plus version.
@@ -137,7 +138,7 @@ Partial Public Class Form5
                         ListBox3.TopIndex = ListBox3.Items.Count - 1
                         Exit Sub
                     Case "RC41"
-                        ListBox3.Items.Add(call1 & " är påloggad " & Mid(xcall, p1 + 8))
+                        ListBox3.Items.Add(call1 & " är påloggad " & Mid(txt, p1 + 8))
                         ListBox3.TopIndex = ListBox3.Items.Count - 1
                         Exit Sub
                     Case "RC42"
@@ -145,58 +146,58 @@ Partial Public Class Form5
                         ListBox3.TopIndex = ListBox3.Items.Count - 1
                         Exit Sub
                     Case "RC43"
-                        ListBox3.Items.Add(call1 & " Version " & Mid(xcall, p1 + 8))
+                        ListBox3.Items.Add(call1 & " Version " & Mid(txt, p1 + 8))
                         ListBox3.TopIndex = ListBox3.Items.Count - 1
                         Exit Sub
                     Case "RC44"
                         send("chat " & chatgroup & " RC45 " & version)
                         Exit Sub
                     Case "RC45"
-                        ListBox3.Items.Add(call1 & " Version" & Mid(xcall, p1 + 8))
+                        ListBox3.Items.Add(call1 & " Version" & Mid(txt, p1 + 8))
                         ListBox3.TopIndex = ListBox3.Items.Count - 1
                         Exit Sub
                 End Select
             End If
 
-            If InStr(xcall, "DX de") > 0 Then
+            If InStr(txt, "DX de") > 0 Then
                 rotate2()
                 ' The spot line is read by fixed columns. The spotter is at 7 (cut at ":", so
                 ' "ABC:" gives "ABC"), the frequency at 14, the spotted call at 25, the comment at
                 ' 40, then fields at 71 and 77.
-                bb = Trim(Mid(xcall, 7, 10))
-                n = InStr(bb, ":")
+                tippsare = Trim(Mid(txt, 7, 10))
+                n = InStr(tippsare, ":")
                 If n > 0 Then
-                    bb = Mid(bb, 1, n - 1)
+                    tippsare = Mid(tippsare, 1, n - 1)
 
                 End If
-                inn4 = Trim(Mid(xcall, 14, 12))
+                frq = Trim(Mid(txt, 14, 12))
                 ' A spot with no frequency skips all band sorting. It still fills DataGridView2
                 ' and goes through the filters.
-                If inn4 = "" Then
+                If frq = "" Then
                     GoTo saknasfrq
                 End If
-                inn5 = Trim(Mid(xcall, 71, 6))
-                inn8 = Trim(Mid(xcall, 77, 4))
-                inn6 = Trim(Mid(xcall, 40, 30))
-                speare = Trim(Mid(xcall, 25, 10))
+                tid = Trim(Mid(txt, 71, 6))
+                inn8 = Trim(Mid(txt, 77, 4))
+                meddelande = Trim(Mid(txt, 40, 30))
+                dx = Trim(Mid(txt, 25, 10))
                 reddxcluster = "DX"
                 For n = 1 To nrft8frq
                     ' The text test does not depend on n, so any line mentioning FT8 matches on
                     ' the first pass. If nrft8frq is 0 the loop never runs, and nothing is tagged
                     ' FT48, not even by that text. Each ft8frq entry covers a window one unit
                     ' wide; for example, 14074 matches 14074.0 up to 14074.9.
-                    If (Val(inn4) >= Val(ft8frq(n)) And Val(inn4) < Val(ft8frq(n)) + 1.0) Or InStr(UCase(xcall), "FT8") Then
+                    If (Val(frq) >= Val(ft8frq(n)) And Val(frq) < Val(ft8frq(n)) + 1.0) Or InStr(UCase(txt), "FT8") Then
                         reddxcluster = "FT48"
                         rotate11()
-                        DataGridView11.Rows(0).Cells(0).Value = xcall
+                        DataGridView11.Rows(0).Cells(0).Value = txt
                         DataGridView11.Rows(0).Cells(0).Style.ForeColor = Color.Black
                         ' Over the 13 prefixes, a spotted-call match (red) is set after a spotter
                         ' match (yellow). So red wins when both match.
                         For n2 = 1 To UBound(smprefix)
-                            If Mid(bb, 1, 2) = smprefix(n2) Then
+                            If Mid(tippsare, 1, 2) = smprefix(n2) Then
                                 DataGridView11.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                             End If
-                            If Mid(speare, 1, 2) = smprefix(n2) Then
+                            If Mid(dx, 1, 2) = smprefix(n2) Then
                                 DataGridView11.Rows(0).Cells(0).Style.ForeColor = Color.Red
                             End If
                         Next
@@ -215,16 +216,16 @@ Partial Public Class Form5
 
                 ' The bounds are exclusive, so this takes values from 50000 to 51999.x. "VHF" from
                 ' a prefix match replaces FT48 here, but "VHF2" does not.
-                If Val(inn4) > 49999 And Val(inn4) < 52000 Then
+                If Val(frq) > 49999 And Val(frq) < 52000 Then
                     rotate5()
-                    DataGridView5.Rows(0).Cells(0).Value = xcall
+                    DataGridView5.Rows(0).Cells(0).Value = txt
                     DataGridView5.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView5.Rows(0).Cells(0).Style.ForeColor = Color.Black
                     If reddxcluster <> "FT48" Then
                         reddxcluster = "VHF2"
                     End If
                     For n2 = 1 To UBound(smprefix)
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             ' The alarm sounds only while Button17 is hidden. This holds for the 6
                             ' m and 2 m tables too, not just the one that sets Button17.
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
@@ -234,10 +235,10 @@ Partial Public Class Form5
                             reddxcluster = "VHF"
                             DataGridView5.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                             If smtp(9) = True Then
-                                sendmailband(xcall, inn4)
+                                sendmailband(txt, frq)
                             End If
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -246,15 +247,15 @@ Partial Public Class Form5
                             DataGridView5.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                             DataGridView5.Rows(0).Cells(0).Style.ForeColor = Color.Red
                             If smtp(9) = True Then
-                                sendmailband(xcall, inn4)
+                                sendmailband(txt, frq)
                             End If
                         End If
                     Next
                 End If
                 ' The bounds are exclusive: 144000 to 145999.x.
-                If Val(inn4) > 143999 And Val(inn4) < 146000 Then
+                If Val(frq) > 143999 And Val(frq) < 146000 Then
                     rotate4()
-                    DataGridView4.Rows(0).Cells(0).Value = xcall
+                    DataGridView4.Rows(0).Cells(0).Value = txt
                     DataGridView4.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView4.Rows(0).Cells(0).Style.ForeColor = Color.Black
                     If reddxcluster <> "FT48" Then
@@ -262,7 +263,7 @@ Partial Public Class Form5
                     End If
                     For n2 = 1 To UBound(smprefix)
 
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -270,7 +271,7 @@ Partial Public Class Form5
                             reddxcluster = "VHF"
                             DataGridView4.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -281,17 +282,17 @@ Partial Public Class Form5
                         End If
                         ' E-mail for this range is sent once per prefix that matches either call.
                         ' It is not sent in the spotter and spotted-call branches above.
-                        If Mid(speare, 1, 2) = smprefix(n2) Or Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Or Mid(tippsare, 1, 2) = smprefix(n2) Then
                             If smtp(10) = True Then
-                                sendmailband(xcall, inn4)
+                                sendmailband(txt, frq)
                             End If
                         End If
                     Next
                 End If
                 ' The bounds are exclusive: 432000 to 437999.x.
-                If Val(inn4) > 431999 And Val(inn4) < 438000 Then
+                If Val(frq) > 431999 And Val(frq) < 438000 Then
                     rotate10()
-                    DataGridView10.Rows(0).Cells(0).Value = xcall
+                    DataGridView10.Rows(0).Cells(0).Value = txt
                     If reddxcluster <> "FT48" Then
                         reddxcluster = "VHF2"
                     End If
@@ -299,7 +300,7 @@ Partial Public Class Form5
                     DataGridView10.Rows(0).Cells(0).Style.ForeColor = Color.Black
                     For n2 = 1 To UBound(smprefix)
 
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -307,10 +308,10 @@ Partial Public Class Form5
                             reddxcluster = "VHF"
                             DataGridView10.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                             If smtp(11) = True Then
-                                sendmailband(xcall, inn4)
+                                sendmailband(txt, frq)
                             End If
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(11) = "True" And Button17.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -319,28 +320,28 @@ Partial Public Class Form5
                             DataGridView10.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                             DataGridView10.Rows(0).Cells(0).Style.ForeColor = Color.Red
                             If smtp(11) = True Then
-                                sendmailband(xcall, inn4)
+                                sendmailband(txt, frq)
                             End If
                         End If
                     Next
                 End If
                 ' This range uses setting 10 and Button18. It never changes reddxcluster, so the
                 ' main list colour comes from other checks.
-                If Val(inn4) > 27999 And Val(inn4) < 29701 Then
+                If Val(frq) > 27999 And Val(frq) < 29701 Then
                     rotate12()
-                    DataGridView12.Rows(0).Cells(0).Value = xcall
+                    DataGridView12.Rows(0).Cells(0).Value = txt
                     DataGridView12.Rows(0).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView12.Rows(0).Cells(0).Style.ForeColor = Color.Black
                     For n2 = 1 To UBound(smprefix)
 
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(10) = "True" And Button18.Visible = False Then
                                 Larm2_6m()
                             End If
                             Button18.Visible = True
                             DataGridView12.Rows(0).Cells(0).Style.ForeColor = Color.Yellow
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             If installningardxcluster(10) = "True" And Button18.Visible = False Then
                                 Larm2_6m()
                             End If
@@ -352,73 +353,73 @@ Partial Public Class Form5
                 End If
                 ' The bounds are exclusive: 1200001 to 1299999.x. A prefix match on either call
                 ' changes "1296" to "12962".
-                If Val(inn4) > 1200000 And Val(inn4) < 1300000 Then
+                If Val(frq) > 1200000 And Val(frq) < 1300000 Then
                     reddxcluster = "1296"
                     For n2 = 1 To UBound(smprefix)
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             reddxcluster = "12962"
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             reddxcluster = "12962"
                         End If
                     Next
                 End If
                 ' The bounds are exclusive: 9900001 to 10999999.x. A prefix match on either call
                 ' changes "100000" to "100002".
-                If Val(inn4) > 9900000 And Val(inn4) < 11000000 Then
+                If Val(frq) > 9900000 And Val(frq) < 11000000 Then
                     reddxcluster = "100000"
                     For n2 = 1 To UBound(smprefix)
 
-                        If Mid(bb, 1, 2) = smprefix(n2) Then
+                        If Mid(tippsare, 1, 2) = smprefix(n2) Then
                             reddxcluster = "100002"
                         End If
-                        If Mid(speare, 1, 2) = smprefix(n2) Then
+                        If Mid(dx, 1, 2) = smprefix(n2) Then
                             reddxcluster = "100002"
                         End If
                     Next
                 End If
 saknasfrq:
-                DataGridView2.Rows(0).Cells(0).Value = inn5
-                DataGridView2.Rows(0).Cells(1).Value = speare
-                DataGridView2.Rows(0).Cells(2).Value = inn4
-                DataGridView2.Rows(0).Cells(3).Value = inn6
-                DataGridView2.Rows(0).Cells(4).Value = bb
+                DataGridView2.Rows(0).Cells(0).Value = tid
+                DataGridView2.Rows(0).Cells(1).Value = dx
+                DataGridView2.Rows(0).Cells(2).Value = frq
+                DataGridView2.Rows(0).Cells(3).Value = meddelande
+                DataGridView2.Rows(0).Cells(4).Value = tippsare
                 DataGridView2.Rows(0).Cells(5).Value = inn8
 
-                Call Form11.kollafilter(inn4, xcall, speare, bb)
+                Call Form11.kollafilter(frq, txt, dx, tippsare)
                 If filtercallnr > 0 Then
                     ' callfiltertraff is cleared before the check and read after it. A 1 left over
                     ' from an earlier line therefore cannot mark this one.
                     callfiltertraff = 0
-                    kollafiltercall(Trim(speare), xcall, inn4)
+                    kollafiltercall(Trim(dx), txt, frq)
                     If callfiltertraff = 1 Then
                         reddxcluster = "CALFILTER"
                     End If
                 End If
                 callfiltertraff = 0
-                kollafiltercallband(Trim(speare), xcall, inn4)
+                kollafiltercallband(Trim(dx), txt, frq)
                 If callfiltertraff = 1 Then
                     reddxcluster = "CALFILTER"
                 End If
-                kollafiltergrid(inn8, xcall)
-                ' speare is already trimmed, so this is an exact match against def(1). It
+                kollafiltergrid(inn8, txt)
+                ' dx is already trimmed, so this is an exact match against def(1). It
                 ' overrides a call-filter or band colour.
-                If speare = def(1) Then
+                If dx = def(1) Then
                     reddxcluster = "EGETCALL"
                 End If
             End If
 
-            If InStr(xcall, "To ALL de") > 0 Then
+            If InStr(txt, "To ALL de") > 0 Then
                 rotate3()
-                DataGridView3.Rows(0).Cells(0).Value = xcall
+                DataGridView3.Rows(0).Cells(0).Value = txt
                 reddxcluster = "ANN"
 
             End If
 
             ' A talk needs both "<own call, upper case> de" and a colon in the same line.
-            If InStr(xcall, UCase(def(7)) & " de") > 0 And InStr(xcall, ":") > 0 Then
+            If InStr(txt, UCase(def(7)) & " de") > 0 And InStr(txt, ":") > 0 Then
 
-                ListBox1.Items.Add(Now & " " & xcall)
+                ListBox1.Items.Add(Now & " " & txt)
                 TabControl1.SelectedTab = talk
                 reddxcluster = "TALK"
                 ListBox1.TopIndex = ListBox1.Items.Count - 1
@@ -432,11 +433,11 @@ saknasfrq:
 
             ' For example, "User ABC has logged out" gives "ABC " in cell 1 and "logged out" in
             ' cell 2. nn+5 skips "User " and nn+4 skips "has ".
-            If InStr(xcall, "User") > 0 And InStr(xcall, "has logged out") > 0 Then
+            If InStr(txt, "User") > 0 And InStr(txt, "has logged out") > 0 Then
                 reddxcluster = "USERUT"
                 rotate6()
-                nn = InStr(xcall, "User")
-                inn8 = Mid(xcall, nn + 5)
+                nn = InStr(txt, "User")
+                inn8 = Mid(txt, nn + 5)
                 nn = InStr(inn8, "has")
                 DataGridView6.Rows(0).Cells(0).Value = Now
                 DataGridView6.Rows(0).Cells(1).Value = Mid(inn8, 1, nn - 1)
@@ -447,11 +448,11 @@ saknasfrq:
 
             End If
 
-            If InStr(xcall, "User") > 0 And InStr(xcall, "has logged in") > 0 Then
+            If InStr(txt, "User") > 0 And InStr(txt, "has logged in") > 0 Then
                 reddxcluster = "USERIN"
                 rotate6()
-                nn = InStr(xcall, "User")
-                inn8 = Mid(xcall, nn + 5)
+                nn = InStr(txt, "User")
+                inn8 = Mid(txt, nn + 5)
                 nn = InStr(inn8, "has")
                 DataGridView6.Rows(0).Cells(0).Value = Now
                 DataGridView6.Rows(0).Cells(1).Value = Mid(inn8, 1, nn - 1)
@@ -468,8 +469,8 @@ saknasfrq:
 
             ' The prefix must match the chat group exactly. In terminalmode 1, chat lines are not
             ' split out.
-            If Mid(xcall, 1, Len(chatgroup)) = chatgroup And terminalmode <> 1 Then
-                ListBox2.Items.Add(Now & " " & xcall)
+            If Mid(txt, 1, Len(chatgroup)) = chatgroup And terminalmode <> 1 Then
+                ListBox2.Items.Add(Now & " " & txt)
                 ' Selecting the last item scrolls it into view. Clearing the selection afterwards
                 ' leaves no highlight.
                 ListBox2.SelectedIndex = ListBox2.Items.Count - 1
@@ -485,90 +486,90 @@ saknasfrq:
 
 
             ' InStr gives a position, and any nonzero position counts as True.
-            If InStr(xcall, "New mail has arrived for you") Then
+            If InStr(txt, "New mail has arrived for you") Then
                 reddxcluster = "NEWMAIL"
 
             End If
 
             ' Both InStr results are Or'ed bitwise. The result is nonzero when either marker is
             ' present.
-            If InStr(xcall, "WCY de") Or InStr(xcall, "WWV de") Then
+            If InStr(txt, "WCY de") Or InStr(txt, "WWV de") Then
                 rotate7()
-                DataGridView7.Rows(0).Cells(0).Value = xcall
+                DataGridView7.Rows(0).Cells(0).Value = txt
                 ' No Case below matches " WCY", so these lines take the default colours.
                 reddxcluster = " WCY"
 
             End If
 
-            ' Every line that gets this far goes into the main list. Row RowCount - 2 gets the
+            ' Every line that gets this far goes into the main list. Row RowCount - nr gets the
             ' text.
             rotate()
-            DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Value = xcall
+            DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Value = txt
             ' The colour comes from the last check above that set reddxcluster. For example, a
             ' chat line that also matched talk is coloured as CHAT.
             Select Case reddxcluster
                 Case "DX"
                     If installningardxcluster(22) = True Then
-                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Black
+                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Black
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.LightGreen
                     Else
-                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.White
+                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.White
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                     End If
                 Case "ANN"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSeaGreen
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSeaGreen
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "TALK"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSteelBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSteelBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "USERIN"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSkyBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSkyBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Green
                 Case "USERUT"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightSkyBlue
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightSkyBlue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "CHAT"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LemonChiffon
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LemonChiffon
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "NEWMAIL"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Yellow
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Yellow
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "EGETCALL"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Red
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Red
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "CALFILTER"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.IndianRed
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.IndianRed
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Yellow
                 Case "VHF"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.IndianRed
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.IndianRed
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "VHF2"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "KW10"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = System.Drawing.SystemColors.ActiveCaption
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Maroon
                 Case "FT48"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.LightGray
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.LightGray
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Blue
                 Case "1296"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Orange
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Orange
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "12962"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Yellow
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Yellow
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case "100000"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Green
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Green
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                 Case "100002"
-                    DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Blue
+                    DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Blue
                     DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Red
                 Case Else
                     If installningardxcluster(22) = True Then
-                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.Black
+                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.Black
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.LightGreen
                     Else
-                        DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.BackColor = Color.White
+                        DataGridView1.Rows(DataGridView1.RowCount - nr).Cells(0).Style.BackColor = Color.White
                         DataGridView1.Rows(DataGridView1.RowCount - 2).Cells(0).Style.ForeColor = Color.Black
                     End If
             End Select

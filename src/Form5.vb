@@ -180,14 +180,14 @@ Partial Public Class Form5
             If def(8) = True Then
                 clientSocket = New System.Net.Sockets.TcpClient(System.Net.Sockets.AddressFamily.InterNetworkV6)
             End If
-            Dim lost As String
+            Dim server As String
             Dim porten As Integer
 
-            lost = def(5)
+            server = def(5)
             ' Val reads only the leading number, so "8000x" gives 8000 and an empty or non-numeric
             ' port gives 0, which makes Connect throw.
             porten = Val(def(6))
-            clientSocket.Connect(lost, porten)
+            clientSocket.Connect(server, porten)
             ' Each successful connect starts its own reader thread on the new socket.
             Dim t As New Threading.Thread(AddressOf getMessage)
             t.Start()
