@@ -19,7 +19,7 @@ Partial Public Class Form11
         Dim ini As New IniFile(path1 & "gridfilter.ini")
         Dim res As String
         Dim nr1 As Integer
-' Any error jumps to the end, and whatever entries were read before it are kept.
+        ' Any error jumps to the end, and whatever entries were read before it are kept.
         On Error GoTo bb
         ListBox4.Items.Clear()
         gridfilternr = 0
